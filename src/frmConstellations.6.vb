@@ -7,13 +7,6 @@ Partial Public Class frmConstellations
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Copies the form's on-screen pixels into the print bitmap, used by GetFormImageForPrinting.
-    ''' </summary>
-    Private Declare Unicode Function BitBlt Lib "gdi32.DLL" (ByVal hdcDest As IntPtr, _
-  ByVal nXDest As Integer, ByVal nYDest As Integer, ByVal nWidth As Integer, _
-  ByVal nHeight As Integer, ByVal hdcSrc As IntPtr, ByVal nXSrc As Integer, _
-  ByVal nYSrc As Integer, ByVal dwRop As Integer) As Boolean
-    ''' <summary>
     ''' Holds one plotted object's integer chart position together with its identity, type and text.
     ''' </summary>
     Private Structure AllChartObjectPositions

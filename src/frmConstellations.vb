@@ -115,8 +115,8 @@ Partial Public Class frmConstellations
     ''' Declared As Single because the Font constructor takes its size as a Single.
     ''' </summary>
     Const FONT_SIZE As Single = 8
-    Const FONT_STYLE_REG = FontStyle.Regular
-    Const FONT_STYLE_ITL = FontStyle.Italic
+    Const FONT_STYLE_REG As FontStyle = FontStyle.Regular
+    Const FONT_STYLE_ITL As FontStyle = FontStyle.Italic
     ''' <summary>
     ''' Both fonts are built once, when the form is created, from the constants above. A change to
     ''' FONT_NAME or FONT_SIZE reaches every label drawn with them. The Font constructor reads

@@ -211,14 +211,14 @@ Public Class NGC
                 wFound = False
                 'if code is a digit
                 'RACE(post 1985)
-                If utlIsDigit(wDescripps(wK, 0).Substring(0, 1)) Then
+                If validation.utlIsDigit(wDescripps(wK, 0).Substring(0, 1)) Then
                     pDescripDecode = pDescripDecode & " " & wDescripps(wK, 0) & " "
                     wFound = True
 
                     'if code begins with an asterisk then ignore the asterisk
                     'RACE
                 ElseIf wDescripps(wK, 0).Substring(0, 1) = "*" And Len(wDescripps(wK, 0)) > 1 Then
-                    If utlIsDigit(Mid(wDescripps(wK, 0), 2, 1)) Then
+                    If validation.utlIsDigit(Mid(wDescripps(wK, 0), 2, 1)) Then
                         pDescripDecode = pDescripDecode & " " & wDescripps(wK, 0) & " "
                         wFound = True
                     End If
@@ -231,7 +231,7 @@ Public Class NGC
 
                 ElseIf wDescripps(wK, 0).Substring(0, 1) = "M" Then
                     If Len(wDescripps(wK, 0)) > 1 Then
-                        If utlIsDigit(Mid(wDescripps(wK, 0), 2, 1)) Then
+                        If validation.utlIsDigit(Mid(wDescripps(wK, 0), 2, 1)) Then
                             pDescripDecode = pDescripDecode & " " & wDescripps(wK, 0) & " "
                             wFound = True
                         End If

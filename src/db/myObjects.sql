@@ -1,0 +1,3 @@
+-- The personal observing list; the build makes myObjects.sdf from it once, and the program keeps it.
+CREATE TABLE best_objects (ID nvarchar(20) NOT NULL, type nvarchar(130) NOT NULL, const_code nvarchar(3) NOT NULL, magnitude float NOT NULL, size nvarchar(30) NOT NULL, ra_hrs int NOT NULL, ra_mins int NOT NULL, ra_secs int NOT NULL, dec_degs int NOT NULL, dec_mins int NOT NULL, dec_secs int NOT NULL, name nvarchar(50), description nvarchar(200), seq integer PRIMARY KEY);
+INSERT INTO best_objects VALUES ('Trapezium', 'OC', 'ORI', 5.1, '0.8', 5, 35, 16, -5, 23, 0, 'Theta-1 Orionis', 'Four stars at the heart of the Orion Nebula', 1);
