@@ -1,6 +1,10 @@
 ''' <summary>The catalogue loaders of basSQLGetAllTableData, over the databases the build made.</summary>
 Public Class CatalogueDataTests
 
+    Public Sub New()
+        UseBuildFolder()
+    End Sub
+
     <Fact>
     Public Sub EachLoader_ReturnsItsSeededRows()
         Assert.Equal(4, basSQLGetAllTableData.GetAllConstellationsAsDataTable.Rows.Count)

@@ -1,10 +1,19 @@
 ' The tests share the program's default forms and its database files, so they run one at a time.
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-''' <summary>The program's main window, loaded once as the program loads it.</summary>
+''' <summary>The program's main window, loaded once as the program loads it, and ways to work it.</summary>
 Public Module TestSetup
 
+    ''' <summary>
+    ''' The tests run in the test host's AppDomain, whose base folder is not the one the build put the
+    ''' databases in: DataDirectory points the connection strings there.
+    ''' </summary>
+    Public Sub UseBuildFolder()
+        AppDomain.CurrentDomain.SetData("DataDirectory", IO.Path.GetDirectoryName(GetType(TestSetup).Assembly.Location))
+    End Sub
+
     Public Function MainWindow() As frmConstellations
+        UseBuildFolder()
         If Not frmConstellations.Visible Then
             frmConstellations.Show()
             Application.DoEvents()
@@ -20,6 +29,30 @@ Public Module TestSetup
         Next
         Application.DoEvents()
     End Sub
+
+    ''' <summary>Runs one of the window's event handlers as its event does.</summary>
+    Public Sub Raise(handler As String, e As EventArgs)
+        Dim form As frmConstellations = MainWindow()
+        form.GetType.GetMethod(handler, Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(form, {form.picConstVis, e})
+        Application.DoEvents()
+    End Sub
+
+    Public Function Mouse(x As Integer, y As Integer, Optional button As MouseButtons = MouseButtons.None) As MouseEventArgs
+        Return New MouseEventArgs(button, 1, x, y, 0)
+    End Function
+
+    ''' <summary>Where the chart put the first object whose description starts with prefix.</summary>
+    Public Function PlottedAt(prefix As String) As Point
+        Dim form As frmConstellations = MainWindow()
+        Dim flags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+        For Each pos As Object In CType(form.GetType.GetField("gChartObjPos", flags).GetValue(form), ArrayList)
+            Dim t As Type = pos.GetType
+            If t.GetField("description", flags).GetValue(pos).ToString.StartsWith(prefix) Then
+                Return New Point(CInt(t.GetField("Xpos", flags).GetValue(pos)), CInt(t.GetField("YPos", flags).GetValue(pos)))
+            End If
+        Next
+        Throw New InvalidOperationException(prefix & " is not on the chart")
+    End Function
 
     ''' <summary>How many pixels of the chart differ from its background colour.</summary>
     Public Function ChartPixels(form As frmConstellations) As Integer
