@@ -322,7 +322,7 @@ Public Class frmMyObjects
             ' Cleared first so that a row which now passes loses the message left by an earlier
             ' failed check.
             Best_objectsDataGridView.Rows(e.RowIndex).ErrorText = Nothing
-            Dim cellID As DataGridViewCell = row.Cells(Best_objectsDataGridView.Columns("col_id").Index)
+            Dim cellID As DataGridViewCell = row.Cells(Best_objectsDataGridView.Columns("col_ID").Index)
             Dim cellType As DataGridViewCell = row.Cells(Best_objectsDataGridView.Columns("col_type").Index)
             Dim cellConstCode As DataGridViewCell = row.Cells(Best_objectsDataGridView.Columns("col_const_code").Index)
             Dim cellMagnitude As DataGridViewCell = row.Cells(Best_objectsDataGridView.Columns("col_magnitude").Index)
