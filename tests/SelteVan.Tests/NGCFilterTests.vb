@@ -1,0 +1,87 @@
+''' <summary>The NGC filter: its form, its estimate and the rules of NGC.ChkNGClFilter.</summary>
+Public Class NGCFilterTests
+
+    <Fact>
+    Public Sub Estimate_CountsTheNGCObjectsOfTheOneTypeKept_AndTheChartDrawsOnlyThose()
+        Dim main As frmConstellations = MainWindow()
+        Try
+            Dim check As New Timer With {.Interval = 100}
+            Dim estimate As String = ""
+            AddHandler check.Tick, Sub()
+                                       Dim filter = Application.OpenForms.OfType(Of frmNGCFilter).FirstOrDefault
+                                       If filter Is Nothing Then Return
+                                       check.Stop()
+                                       filter.RgNGCFilterOn.Checked = True
+                                       For Each box In {filter.chkGlob, filter.chkOpenCluster, filter.chkPlanetaryNeb, filter.chkNebulae, filter.chkStars, filter.chkOther, filter.chkUnknown}
+                                           box.Checked = False
+                                       Next
+                                       filter.chkGalaxy.Checked = True
+                                       filter.CmdEstimateNGCTotal.PerformClick()
+                                       estimate = filter.txtEstimateTotal.Text & " " & filter.txtEstimatePcnt.Text
+                                       filter.Close()
+                                   End Sub
+            main.ShowNGC.PerformClick()
+            ChooseConstellation("AND")
+            Assert.Equal("NGC: 4", main.lblCurrObjNGC.Text)
+            check.Start()
+            main.btnNGCFilter.PerformClick()
+            Application.DoEvents()
+            ' Three of the fifteen seeded NGC objects are galaxies; two of them lie in Andromeda.
+            Assert.Equal("3 20", estimate)
+            Assert.True(My.Settings.NGCFilter_on)
+            Assert.Equal("NGC: 2", main.lblCurrObjNGC.Text)
+        Finally
+            My.Settings.Reset()
+            main.ShowNGC.PerformClick()
+        End Try
+    End Sub
+
+    <Fact>
+    Public Sub FilterRules_HoldAsWritten()
+        Dim ngc As New NGC
+        Try
+            My.Settings.NGCFilter_on = False
+            My.Settings.NGCFilter_galaxy = False
+            Assert.True(ngc.ChkNGClFilter("", 30, 0, "GX"))
+            My.Settings.NGCFilter_on = True
+            Assert.False(ngc.ChkNGClFilter("", 9, 5, "GX"))
+            My.Settings.NGCFilter_galaxy = True
+            My.Settings.NGCFilter_openCluster = False
+            Assert.True(ngc.ChkNGClFilter("", 9, 5, "GX"))
+            Assert.False(ngc.ChkNGClFilter("", 9, 5, "OC"))
+
+            My.Settings.NGCFilter_magThresholdValue = 10
+            My.Settings.NGCFilter_magThresholdDirection = "BRIGHTER"
+            Assert.False(ngc.ChkNGClFilter("", 11, 5, "GX"))
+            My.Settings.NGCFilter_magThresholdDirection = "DIMMER"
+            Assert.False(ngc.ChkNGClFilter("", 9, 5, "GX"))
+            Assert.True(ngc.ChkNGClFilter("", 11, 5, "GX"))
+
+            My.Settings.NGCFilter_sizeThresholdValue = 5
+            My.Settings.NGCFilter_sizeThresholdDirection = "BIGGER"
+            Assert.False(ngc.ChkNGClFilter("", 11, 3, "GX"))
+            My.Settings.NGCFilter_sizeThresholdDirection = "SMALLER"
+            Assert.False(ngc.ChkNGClFilter("", 11, 6, "GX"))
+            Assert.True(ngc.ChkNGClFilter("", 11, 3, "GX"))
+
+            ' Unknown magnitude or size is 0: kept unless excluded.
+            Assert.True(ngc.ChkNGClFilter("", 0, 0, "GX"))
+            My.Settings.NGCFilter_excludeUnknownMag = True
+            Assert.False(ngc.ChkNGClFilter("", 0, 3, "GX"))
+            My.Settings.NGCFilter_excludeUnknownSize = True
+            Assert.False(ngc.ChkNGClFilter("", 11, 0, "GX"))
+
+            My.Settings.NGCFilter_magnificent = False
+            Assert.False(ngc.ChkNGClFilter("!!! eeB", 11, 3, "GX"))
+            Assert.True(ngc.ChkNGClFilter("!! vB", 11, 3, "GX"))
+            My.Settings.NGCFilter_veryRemarkable = False
+            Assert.False(ngc.ChkNGClFilter("!! vB", 11, 3, "GX"))
+            My.Settings.NGCFilter_remarkable = False
+            Assert.False(ngc.ChkNGClFilter("!, vB", 11, 3, "GX"))
+            Assert.True(ngc.ChkNGClFilter("vB", 11, 3, "GX"))
+        Finally
+            My.Settings.Reset()
+        End Try
+    End Sub
+
+End Class
