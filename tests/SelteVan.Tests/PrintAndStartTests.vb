@@ -1,0 +1,78 @@
+Imports System.Drawing.Printing
+
+''' <summary>Print (to the PDF printer queue set up as README says) and Start Maximised.</summary>
+Public Class PrintAndStartTests
+
+    Private Shared ReadOnly Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
+
+    ''' <summary>Clicks a menu entry that opens a modal dialog, and answers the dialog with its accept button.</summary>
+    Private Shared Sub ClickAndAccept(entry As ToolStripItem, Optional accept As Boolean = True)
+        Dim before = Application.OpenForms.Cast(Of Form).ToList
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    Dim dialog = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) Not before.Contains(f))
+                                    If dialog Is Nothing Then Return
+                                    answer.Stop()
+                                    If accept AndAlso dialog.AcceptButton IsNot Nothing Then dialog.AcceptButton.PerformClick() Else dialog.Close()
+                                End Sub
+        answer.Start()
+        entry.PerformClick()
+        Application.DoEvents()
+    End Sub
+
+    <Fact>
+    Public Sub Preview_HoldsTheWindowImageOnOnePage()
+        Dim main As frmConstellations = MainWindow()
+        ChooseConstellation("ORI")
+        ClickAndAccept(main.PrintPreviewToolStripMenuItem, accept:=False)
+        Dim image = CType(GetType(frmConstellations).GetField("prtFormImage", Flags).GetValue(main), Bitmap)
+        Assert.Equal(main.ClientSize, image.Size)
+        Dim document = CType(GetType(frmConstellations).GetField("_pd", Flags).GetValue(main), PrintDocument)
+        Dim preview As New PreviewPrintController
+        document.PrintController = preview
+        document.Print()
+        document.PrintController = New StandardPrintController
+        Assert.Single(preview.GetPreviewPageInfo)
+    End Sub
+
+    <Fact>
+    Public Sub Print_WritesAPdfThroughTheDefaultQueue()
+        Dim main As frmConstellations = MainWindow()
+        Dim folder As String = Environment.GetEnvironmentVariable("SELTEVAN_PDF_DIR")
+        If String.IsNullOrEmpty(folder) Then folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
+        Dim started As Date = Date.Now.AddSeconds(-1)
+        ChooseConstellation("CRU")
+        ClickAndAccept(main.PrintToolStripMenuItem)
+        Dim printed As Boolean
+        For tries As Integer = 1 To 60
+            printed = IO.Directory.Exists(folder) AndAlso IO.Directory.GetFiles(folder, "*.pdf").Any(Function(f) IO.File.GetLastWriteTime(f) >= started AndAlso New IO.FileInfo(f).Length > 0)
+            If printed Then Exit For
+            Threading.Thread.Sleep(500)
+        Next
+        Assert.True(printed, "no PDF in " & folder)
+    End Sub
+
+    <Fact>
+    Public Sub StartMaximised_IsKept_AndTheNextStartOpensMaximised()
+        Dim main As frmConstellations = MainWindow()
+        main.StartMaximisedToolStripMenuItem.PerformClick()
+        Dim nextStart As frmConstellations = Nothing
+        Try
+            Assert.True(My.Settings.MaximiseOnStartup)
+            nextStart = New frmConstellations
+            nextStart.Show()
+            For wait As Integer = 1 To 20
+                Application.DoEvents()
+                Threading.Thread.Sleep(50)
+            Next
+            ' Mono reports the state as Normal; the window manager has given it the whole screen.
+            Assert.True(nextStart.Width >= Screen.PrimaryScreen.WorkingArea.Width AndAlso nextStart.Height >= Screen.PrimaryScreen.WorkingArea.Height,
+                        "not maximised: " & nextStart.Size.ToString)
+        Finally
+            nextStart?.Close()
+            main.StartMaximisedToolStripMenuItem.PerformClick()
+        End Try
+        Assert.False(My.Settings.MaximiseOnStartup)
+    End Sub
+
+End Class
