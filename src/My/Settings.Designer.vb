@@ -102,108 +102,84 @@ Namespace My
             End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Microsoft Sans Serif, 8pt")>  _
-        Public Property chartObjectFont() As Global.System.Drawing.Font
+        Public ReadOnly Property chartObjectFont() As Global.System.Drawing.Font
             Get
                 Return CType(Me("chartObjectFont"),Global.System.Drawing.Font)
             End Get
-            Set
-                Me("chartObjectFont") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Microsoft Sans Serif, 8pt")>  _
-        Public Property ChartAxisLabelsFont() As Global.System.Drawing.Font
+        Public ReadOnly Property ChartAxisLabelsFont() As Global.System.Drawing.Font
             Get
                 Return CType(Me("ChartAxisLabelsFont"),Global.System.Drawing.Font)
             End Get
-            Set
-                Me("ChartAxisLabelsFont") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Microsoft Sans Serif, 8pt")>  _
-        Public Property chartStarNameFont() As Global.System.Drawing.Font
+        Public ReadOnly Property chartStarNameFont() As Global.System.Drawing.Font
             Get
                 Return CType(Me("chartStarNameFont"),Global.System.Drawing.Font)
             End Get
-            Set
-                Me("chartStarNameFont") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Black")>  _
-        Public Property chartBackColour() As Global.System.Drawing.Color
+        Public ReadOnly Property chartBackColour() As Global.System.Drawing.Color
             Get
                 Return CType(Me("chartBackColour"),Global.System.Drawing.Color)
             End Get
-            Set
-                Me("chartBackColour") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Yellow")>  _
-        Public Property chartConstBorderColour() As Global.System.Drawing.Color
+        Public ReadOnly Property chartConstBorderColour() As Global.System.Drawing.Color
             Get
                 Return CType(Me("chartConstBorderColour"),Global.System.Drawing.Color)
             End Get
-            Set
-                Me("chartConstBorderColour") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("White")>  _
-        Public Property chartConstShapeColour() As Global.System.Drawing.Color
+        Public ReadOnly Property chartConstShapeColour() As Global.System.Drawing.Color
             Get
                 Return CType(Me("chartConstShapeColour"),Global.System.Drawing.Color)
             End Get
-            Set
-                Me("chartConstShapeColour") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("Yellow")>  _
-        Public Property chartObjectTextColour() As Global.System.Drawing.Color
+        Public ReadOnly Property chartObjectTextColour() As Global.System.Drawing.Color
             Get
                 Return CType(Me("chartObjectTextColour"),Global.System.Drawing.Color)
             End Get
-            Set
-                Me("chartObjectTextColour") = value
-            End Set
         End Property
 
-        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
          Global.System.CodeDom.Compiler.GeneratedCodeAttribute("Microsoft.VisualStudio.Editors.SettingsDesigner.SettingsSingleFileGenerator", "10.0.0.0"),  _
          Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
          Global.System.Configuration.DefaultSettingValueAttribute("White")>  _
-        Public Property chartRADecLineColour() As Global.System.Drawing.Color
+        Public ReadOnly Property chartRADecLineColour() As Global.System.Drawing.Color
             Get
                 Return CType(Me("chartRADecLineColour"),Global.System.Drawing.Color)
             End Get
-            Set
-                Me("chartRADecLineColour") = value
-            End Set
         End Property
 
         <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
