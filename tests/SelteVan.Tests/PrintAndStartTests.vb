@@ -1,6 +1,6 @@
 Imports System.Drawing.Printing
 
-''' <summary>Print (to the PDF printer queue set up as README says) and Start Maximised.</summary>
+''' <summary>Print (to the PDF printer queue set up as README says), Start Maximised and Help.</summary>
 Public Class PrintAndStartTests
 
     Private Shared ReadOnly Flags As Reflection.BindingFlags = Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Public
@@ -73,6 +73,19 @@ Public Class PrintAndStartTests
             main.StartMaximisedToolStripMenuItem.PerformClick()
         End Try
         Assert.False(My.Settings.MaximiseOnStartup)
+    End Sub
+
+    <Fact>
+    Public Sub HelpAbout_ShowsTheProgramsTitleVersionAndDescription()
+        Dim main As frmConstellations = MainWindow()
+        main.helpAbout.PerformClick()
+        Application.DoEvents()
+        Assert.True(frmAbout.Visible)
+        ' Read from the program that runs: under the tests, the test host.
+        Assert.Equal({My.Application.Info.Title, "Version " & My.Application.Info.Version.ToString}, {frmAbout.LabelTitle.Text, frmAbout.LabelVersion.Text})
+        Assert.Equal("About " & My.Application.Info.Title, frmAbout.Text)
+        frmAbout.OKButton.PerformClick()
+        Assert.False(frmAbout.Visible)
     End Sub
 
 End Class
