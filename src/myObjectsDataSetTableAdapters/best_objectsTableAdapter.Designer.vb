@@ -210,8 +210,6 @@ Namespace myObjectsDataSetTableAdapters
             End If
             Dim workTransaction As Global.System.Data.SqlServerCe.SqlCeTransaction = workConnection.BeginTransaction
             Dim result As Integer = 0
-            ' The rows keep their changes until the commit, so a failed save can be sent again.
-            Me.best_objectsTableAdapter.Adapter.AcceptChangesDuringUpdate = false
             Try
                 Me.best_objectsTableAdapter.Transaction = workTransaction
                 If (Me.UpdateOrder = UpdateOrderOption.UpdateInsertDelete) Then
@@ -221,12 +219,10 @@ Namespace myObjectsDataSetTableAdapters
                 End If
                 result = (result + Me.best_objectsTableAdapter.Update(deleted))
                 workTransaction.Commit
-                table.AcceptChanges
             Catch
                 workTransaction.Rollback
                 Throw
             Finally
-                Me.best_objectsTableAdapter.Adapter.AcceptChangesDuringUpdate = true
                 Me.best_objectsTableAdapter.Transaction = Nothing
                 If workConnOpened Then
                     workConnection.Close
