@@ -20,28 +20,40 @@ Public Class PrintAndStartTests
         Application.DoEvents()
     End Sub
 
-    <Fact>
-    Public Sub Preview_HoldsTheWindowImageOnOnePage()
-        Dim main As frmConstellations = MainWindow()
-        ChooseConstellation("ORI")
-        ClickAndAccept(main.PrintPreviewToolStripMenuItem, accept:=False)
-        Dim image = CType(GetType(frmConstellations).GetField("prtFormImage", Flags).GetValue(main), Bitmap)
-        Assert.Equal(main.ClientSize, image.Size)
-        Dim document = CType(GetType(frmConstellations).GetField("_pd", Flags).GetValue(main), PrintDocument)
-        Dim preview As New PreviewPrintController
-        document.PrintController = preview
-        document.Print()
-        document.PrintController = New StandardPrintController
-        Assert.Single(preview.GetPreviewPageInfo)
-    End Sub
+    ''' <summary>Opens Print Preview from its menu entry and closes it; returns how many pages it showed.</summary>
+    Private Shared Function PreviewPages(main As frmConstellations) As Integer
+        Dim pages As Integer = -1
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    Dim preview = Application.OpenForms.OfType(Of PrintPreviewDialog).FirstOrDefault
+                                    If preview Is Nothing Then Return
+                                    answer.Stop()
+                                    ' Mono's preview control keeps the pages it shows in page_infos.
+                                    preview.PrintPreviewControl.Refresh()
+                                    pages = CType(GetType(PrintPreviewControl).GetField("page_infos", Flags).GetValue(preview.PrintPreviewControl), Array).Length
+                                    preview.Close()
+                                End Sub
+        answer.Start()
+        main.PrintPreviewToolStripMenuItem.PerformClick()
+        Application.DoEvents()
+        Return pages
+    End Function
 
+    ''' <summary>
+    ''' In the order a user takes them, Print Preview shows the window image on one page, Print writes
+    ''' it through the default queue, and Print Preview shows the page again.
+    ''' </summary>
     <Fact>
-    Public Sub Print_WritesAPdfThroughTheDefaultQueue()
+    Public Sub PreviewPrintAndPreviewAgain_EachGivesThePage()
         Dim main As frmConstellations = MainWindow()
         Dim folder As String = Environment.GetEnvironmentVariable("SELTEVAN_PDF_DIR")
         If String.IsNullOrEmpty(folder) Then folder = IO.Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.UserProfile), "PDF")
-        Dim started As Date = Date.Now.AddSeconds(-1)
         ChooseConstellation("CRU")
+        Assert.Equal(1, PreviewPages(main))
+        Dim image = CType(GetType(frmConstellations).GetField("prtFormImage", Flags).GetValue(main), Bitmap)
+        Assert.Equal(main.ClientSize, image.Size)
+
+        Dim started As Date = Date.Now.AddSeconds(-1)
         ClickAndAccept(main.PrintToolStripMenuItem)
         Dim printed As Boolean
         For tries As Integer = 1 To 60
@@ -50,6 +62,8 @@ Public Class PrintAndStartTests
             Threading.Thread.Sleep(500)
         Next
         Assert.True(printed, "no PDF in " & folder)
+
+        Assert.Equal(1, PreviewPages(main))
     End Sub
 
     <Fact>
