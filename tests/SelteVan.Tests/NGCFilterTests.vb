@@ -84,4 +84,29 @@ Public Class NGCFilterTests
         End Try
     End Sub
 
+    ''' <summary>
+    ''' From no saved settings, the filter's settings saved and read back as an exit and the next start
+    ''' do: a criterion left at its default keeps it, and one the user saved keeps its value through a
+    ''' start that leaves it.
+    ''' </summary>
+    <Fact>
+    Public Sub FilterSettings_KeepTheirDefaultsAndSavedValuesAcrossStarts()
+        ' No saved settings: the file the last save wrote is removed.
+        My.Settings.Save()
+        Dim saved = New IO.DirectoryInfo(Environment.GetFolderPath(Environment.SpecialFolder.LocalApplicationData)).GetFiles("user.config", IO.SearchOption.AllDirectories)
+        saved.OrderBy(Function(f) f.LastWriteTimeUtc).Last.Delete()
+        My.Settings.Reload()
+        Try
+            My.Settings.NGCFilter_on = True
+            For start As Integer = 1 To 2
+                My.Settings.Save()
+                My.Settings.Reload()
+            Next
+            Assert.Equal("BIGGER", My.Settings.NGCFilter_sizeThresholdDirection)
+            Assert.True(My.Settings.NGCFilter_on)
+        Finally
+            My.Settings.Reset()
+        End Try
+    End Sub
+
 End Class
