@@ -70,10 +70,16 @@ Public Class drawConstObject
         globClusterbmp.MakeTransparent(Color.Black)
         planetaryNebBmp.MakeTransparent(Color.Black)
         diffuseNebBmp.MakeTransparent(Color.Black)
+        emissionNebBmp.MakeTransparent(Color.Black)
         galaxyBmp.MakeTransparent(Color.Black)
         planetBmp.MakeTransparent(Color.Black)
         lx200StarBmp.MakeTransparent(Color.Black)
         ngcObjectBmp.MakeTransparent(Color.Black)
+
+        variableGT3Bmp.MakeTransparent(Color.Black)
+        variableLT3Bmp.MakeTransparent(Color.Black)
+        doubleGT3Bmp.MakeTransparent(Color.Black)
+        doublelT3Bmp.MakeTransparent(Color.Black)
 
         ' Get colours drom setting file
         Me.chartBackColour = My.Settings.chartBackColour
@@ -140,25 +146,25 @@ Public Class drawConstObject
                 yOff = Convert.ToInt32(starBmpMag6.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(starBmpMag6, pX - xOff, pY - yOff)
             Case 7
-                xOff = Convert.ToInt32(starBmpMag6.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag6.Height / 2)
+                xOff = Convert.ToInt32(starBmpMag7.Width / 2)
+                yOff = Convert.ToInt32(starBmpMag7.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(starBmpMag7, pX - xOff, pY - yOff)
             Case 8
-                xOff = Convert.ToInt32(starBmpMag6.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag6.Height / 2)
+                xOff = Convert.ToInt32(starBmpMag7.Width / 2)
+                yOff = Convert.ToInt32(starBmpMag7.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(starBmpMag7, pX - xOff, pY - yOff)
 
             Case 9
-                xOff = Convert.ToInt32(starBmpMag6.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag6.Height / 2)
+                xOff = Convert.ToInt32(starBmpMag7.Width / 2)
+                yOff = Convert.ToInt32(starBmpMag7.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(starBmpMag7, pX - xOff, pY - yOff)
             Case 10
-                xOff = Convert.ToInt32(starBmpMag0.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag0.Height / 2)
+                xOff = Convert.ToInt32(starBmpMag7.Width / 2)
+                yOff = Convert.ToInt32(starBmpMag7.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(starBmpMag7, pX - xOff, pY - yOff)
             Case Else
-                xOff = Convert.ToInt32(starBmpMag6.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag6.Height / 2)
+                xOff = Convert.ToInt32(starBmpMag7.Width / 2)
+                yOff = Convert.ToInt32(starBmpMag7.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(starBmpMag7, pX - xOff, pY - yOff)
         End Select
 
@@ -175,13 +181,13 @@ Public Class drawConstObject
         Select Case pMag
 
             Case -2 To 3
-                xOff = Convert.ToInt32(starBmpMag0.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag0.Height / 2)
+                xOff = Convert.ToInt32(doublelT3Bmp.Width / 2)
+                yOff = Convert.ToInt32(doublelT3Bmp.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(doublelT3Bmp, pX - xOff, pY - yOff)
 
             Case Else
-                xOff = Convert.ToInt32(starBmpMag6.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag6.Height / 2)
+                xOff = Convert.ToInt32(doubleGT3Bmp.Width / 2)
+                yOff = Convert.ToInt32(doubleGT3Bmp.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(doubleGT3Bmp, pX - xOff, pY - yOff)
         End Select
 
@@ -198,13 +204,13 @@ Public Class drawConstObject
 
         Select Case pMag
             Case -2 To 3
-                xOff = Convert.ToInt32(starBmpMag0.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag0.Height / 2)
+                xOff = Convert.ToInt32(variableLT3Bmp.Width / 2)
+                yOff = Convert.ToInt32(variableLT3Bmp.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(variableLT3Bmp, pX - xOff, pY - yOff)
 
             Case Else
-                xOff = Convert.ToInt32(starBmpMag6.Width / 2)
-                yOff = Convert.ToInt32(starBmpMag6.Height / 2)
+                xOff = Convert.ToInt32(variableGT3Bmp.Width / 2)
+                yOff = Convert.ToInt32(variableGT3Bmp.Height / 2)
                 frmConstellations.bmpChartGraphics.DrawImage(variableGT3Bmp, pX - xOff, pY - yOff)
         End Select
 
@@ -228,7 +234,7 @@ Public Class drawConstObject
                 drawDeepSky(deepSkyDrawType.lx200Star, px, py)
 
                 ' These are drawn as stars - if pMag is not specified in the call, it ensure is set to above maximum
-            Case "BS", "RS", "SN", "Car", "CAR", "Q", "QS", "RS"
+            Case "BS", "RS", "SN", "Car", "CAR", "Q", "RS"
                 ' With pMag left at NO_MAG this draws the faintest star bitmap.
                 drawStar(pMag, px, py)
             Case "BSC"
@@ -549,6 +555,13 @@ Public Class drawConstObject
             variableLT3Bmp = New Bitmap(My.Resources.VariableLT3)
             doubleGT3Bmp = New Bitmap(My.Resources.doubleGT3)
             doublelT3Bmp = New Bitmap(My.Resources.doubleLT3)
+
+            ' As in New, the black around each symbol is made transparent again.
+            For Each bmp As Bitmap In {starBmpMag0, starBmpMag1, starBmpMag2, starBmpMag3, starBmpMag4, starBmpMag5, starBmpMag6, starBmpMag7,
+                                       openClusterbmp, globClusterbmp, planetaryNebBmp, diffuseNebBmp, emissionNebBmp, galaxyBmp, planetBmp, lx200StarBmp, ngcObjectBmp,
+                                       variableGT3Bmp, variableLT3Bmp, doubleGT3Bmp, doublelT3Bmp}
+                bmp.MakeTransparent(Color.Black)
+            Next
 
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "In Sub: " & System.Reflection.MethodInfo.GetCurrentMethod().Name)

@@ -140,6 +140,9 @@ Module basSQLGetAllTableData
 
         Else
             dt = ta.GetData
+            For Each moon As DataRow In dt.Select("name = 'Moon'")
+                dt.Rows.Remove(moon)
+            Next
         End If
 
         Return dt
@@ -272,16 +275,19 @@ Module basSQLGetAllTableData
         ' The connection is opened here, so Fill leaves it open and it stays open until the Close
         ' below.
         con.Open()
-        dtName = pDataTableName
-        ' The same name is used to fill and to look up the table, so the lookup always finds the
-        ' table that Fill created.
-        da.Fill(ds, dtName)
-        dt = ds.Tables(dtName)
+        Try
+            dtName = pDataTableName
+            ' The same name is used to fill and to look up the table, so the lookup always finds the
+            ' table that Fill created.
+            da.Fill(ds, dtName)
+            dt = ds.Tables(dtName)
 
-        ' The returned table holds its rows in memory, so it can still be used after the
-        ' connection is disposed.
-        con.Close()
-        con.Dispose()
+            ' The returned table holds its rows in memory, so it can still be used after the
+            ' connection is disposed. A failed Fill closes it too.
+        Finally
+            con.Close()
+            con.Dispose()
+        End Try
         Return dt
     End Function
 
@@ -307,12 +313,15 @@ Module basSQLGetAllTableData
         da.SelectCommand = cmd
         ds = New DataSet
         con.Open()
-        dtName = pDataTableName
-        da.Fill(ds, dtName)
-        dt = ds.Tables(dtName)
+        Try
+            dtName = pDataTableName
+            da.Fill(ds, dtName)
+            dt = ds.Tables(dtName)
 
-        con.Close()
-        con.Dispose()
+        Finally
+            con.Close()
+            con.Dispose()
+        End Try
         Return dt
     End Function
 

@@ -340,6 +340,7 @@ Partial Public Class frmConstellations
         Dim NewFontSize As Integer
         Try
 
+            If bmpChartGraphics IsNot Nothing Then bmpChartGraphics.Dispose()
             bmpChartGraphics = System.Drawing.Graphics.FromImage(bmpChart)
 
             Cursor.Current = Cursors.WaitCursor
@@ -704,10 +705,12 @@ Partial Public Class frmConstellations
                     ' RA is read as "hh:mm" by position.
                     ra = rowDSOverlay.Item("RA").ToString 'returns hh:mm
                     ' Dec is read as "+dd:mm" or "-dd:mm". The substring (0, 3) keeps the sign
-                    ' with the degrees, so "-05:23" gives -5 and 23.
+                    ' with the degrees, so "-05:23" gives -5 and 23; "-00:28" keeps it only in
+                    ' the text, which signs the result.
                     dec = rowDSOverlay.Item("DEC").ToString 'returns +-dd:mm
                     Calc.HMStoDecimal(Convert.ToInt32(ra.Substring(0, 2)), Convert.ToInt32(ra.Substring(3, 2)), 0, hra)
                     Calc.HMStoDecimal(Convert.ToInt32(dec.Substring(0, 3)), Convert.ToInt32(dec.Substring(4, 2)), 0, hdecl)
+                    If dec.StartsWith("-") Then hdecl = -Math.Abs(hdecl)
 
                     hnbr = rowDSOverlay.Item("herschelnbr").ToString
                     objStr = "HERSCHEL" + rowDSOverlay.Item("type").ToString

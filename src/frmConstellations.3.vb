@@ -249,8 +249,7 @@ Partial Public Class frmConstellations
             NGCCt = 0
             'now cycle thru. the list of NGC objects that matches the constellation and draw them
             For Each NGCRow In lstNGC
-                ' A blank magnitude or diameter makes Convert.ToSingle throw in the filter call
-                ' below, which ends the loop for all remaining rows.
+                ' A blank magnitude or diameter is passed to the filter as 0, its unknown value.
                 If NGCRow.Item("const_code").ToString = p_const_code Then
                     'convert ra and dec to decimal
                     oCalc.HMStoDecimal(Convert.ToInt32(NGCRow.Item("ra_hrs").ToString), _
@@ -266,8 +265,8 @@ Partial Public Class frmConstellations
                     ngcNo = NGCRow.Item(0).ToString
                     'verify if the NGC catalog object should be drawn or not based on NGC filters and others
                     If (ngc.ChkNGClFilter(NGCRow.Item("description").ToString, _
-                                          Convert.ToSingle(NGCRow.Item("magnitude")), _
-                                            Convert.ToSingle(NGCRow.Item("diameter")), _
+                                          Convert.ToSingle(If(IsDBNull(NGCRow.Item("magnitude")), 0, NGCRow.Item("magnitude"))), _
+                                            Convert.ToSingle(If(IsDBNull(NGCRow.Item("diameter")), 0, NGCRow.Item("diameter"))), _
                                             NGCRow.Item("type").ToString)) = True Then
                         'ok draw the object
                         objType = "NGC" & NGCRow.Item("type").ToString

@@ -220,10 +220,15 @@ Partial Public Class frmConstellations
             ' with zero width throws an ArgumentException.
             If picConstVis.Width = 0 Then Return
 
-            ' if the form is resized then resize the chart
+            ' if the form is resized then resize the chart; the old bitmaps are released, once
+            ' the picture box no longer shows them
+            picConstVis.Image = Nothing
+            If bmpChartGraphics IsNot Nothing Then bmpChartGraphics.Dispose()
+            If bmpChart IsNot Nothing Then bmpChart.Dispose()
             bmpChart = New Bitmap(picConstVis.Width, picConstVis.Height)
 
             'clear picture drawing area
+            If bmp2 IsNot Nothing Then bmp2.Dispose()
             bmp2 = New Bitmap(bmpChart.Width, bmpChart.Height)
 
             ' There is nothing to redraw until a constellation code has been stored.
@@ -271,13 +276,14 @@ Partial Public Class frmConstellations
                 ' Seconds are passed as 0.
                 calcs.HMStoDecimal(Convert.ToInt32(lx200star.Item(1).ToString), Convert.ToInt32(lx200star.Item(2)), 0, star_Ra)
                 ' The dec sign is held in its own column and is applied to the degrees before
-                ' conversion.
+                ' conversion, and to the result, as 0 degrees cannot carry it.
                 If lx200star.Item("dec_sign").ToString = "-" Then
                     lx200_dec_min = -(Convert.ToInt32(lx200star.Item(4).ToString))
                 Else
                     lx200_dec_min = Convert.ToInt32(lx200star.Item(4).ToString)
                 End If
                 calcs.HMStoDecimal(lx200_dec_min, Convert.ToInt32(lx200star.Item(5)), 0, star_Dec)
+                If lx200star.Item("dec_sign").ToString = "-" Then star_Dec = -Math.Abs(star_Dec)
 
                 objStarLabel = lx200star.Item(0).ToString & " (" & lx200star.Item(8).ToString & ")"
                 star_Mag = Convert.ToDouble(lx200star.Item(6).ToString)
@@ -353,8 +359,8 @@ Partial Public Class frmConstellations
 
             If g_span_0hrs Then
                 ' In the wrapped case the chart covers RA from pRAMax up to 24 and from 0 up to
-                ' pRaMin. The widening therefore lowers pRAMax by 0.5, while pRaMin is only
-                ' rounded. The 0.5 check keeps the argument to CByte non-negative, because a value
+                ' pRaMin. The widening therefore lowers pRAMax by 0.5 and raises pRaMin by 0.5
+                ' before rounding. The 0.5 check keeps the argument to CByte non-negative, because a value
                 ' that rounds below zero is outside the Byte range and raises an
                 ' OverflowException.
                 If pRAMax <= 0.5 Then
@@ -362,7 +368,7 @@ Partial Public Class frmConstellations
                 Else
                     raMaxPos = CByte(pRAMax - 0.5)
                 End If
-                raMinPos = CByte(pRaMin)
+                raMinPos = CByte(pRaMin + 0.5)
             Else
                 ' In the ordinary case both ends are widened by 0.5 h and then rounded to a whole
                 ' hour, so pRAMax 5.3 gives CByte(5.8) = 6.
@@ -510,7 +516,7 @@ Partial Public Class frmConstellations
                 Else
                     raMaxPos = CByte(pRAMax - 0.5)
                 End If
-                raMinPos = CByte(pRaMin)
+                raMinPos = CByte(pRaMin + 0.5)
             Else
                 raMaxPos = CByte(pRAMax + 0.5)
                 If pRaMin <= 0.5 Then

@@ -48,8 +48,8 @@ Partial Public Class frmConstellations
 
             ' When the chart crosses 0h, pRAMax is the evening-side start and pRaMin the
             ' small-hours end. A star passes if its RA is from limRAMax to 24 or from 0 to
-            ' limRAMin. For 22.7 and 1.3 that gives 22h to 24h plus 0h to 1h. Only the evening
-            ' side gets the half-hour widening.
+            ' limRAMin. For 22.7 and 1.3 that gives 22h to 24h plus 0h to 2h. Both sides get the
+            ' half-hour widening.
             If g_span_0hrs Then
                 'if min and max dec have the same sign and if they span 0 degrees, then
                 'star can be found in 2 separate declination areas. Get max RA for the part of the 
@@ -60,7 +60,7 @@ Partial Public Class frmConstellations
                     limRAMax = pRAMax - 0.5
                 End If
                 'get the min RA for the part of the graph from 0 to 6
-                limRAMin = pRaMin
+                limRAMin = pRaMin + 0.5
             Else
                 'get the max and min RAs for either the + or - dec promixing 0hrs
                 limRAMax = pRAMax + 0.5
@@ -106,6 +106,7 @@ Partial Public Class frmConstellations
                 End If
 
                 calc.HMStoDecimal(degs, objDoubleStar("dec_mins"), 0, decDec)
+                If objDoubleStar("dec_sign").ToString = "-" Then decDec = -Abs(decDec)
                 name = objDoubleStar("name").ToString
                 magnitude = objDoubleStar("mag1").ToString
                 If syn = "-" Or syn = "+" Then
@@ -209,7 +210,7 @@ Partial Public Class frmConstellations
                     limRAMax = pRAMax - 0.5
                 End If
                 'get the min RA for the part of the graph from 0 to 6
-                limRAMin = pRaMin
+                limRAMin = pRaMin + 0.5
             Else
                 'get the max and min RAs for either the + or - dec promixing 0hrs
                 limRAMax = pRAMax + 0.5
@@ -247,6 +248,7 @@ Partial Public Class frmConstellations
                         degs = objVarStar("dec_degs").ToString
                     End If
                     calc.HMStoDecimal(degs, objVarStar("dec_mins"), 0, decDec)
+                    If objVarStar("dec_sign").ToString = "-" Then decDec = -Abs(decDec)
                     InRange = False
                     If syn = "-" Or syn = "+" Then
                         If g_span_0hrs Then
@@ -429,7 +431,7 @@ Partial Public Class frmConstellations
             calc.decimalToHMS(raDec, deg, mins, secs)
             currRA.Text = "RA: " & deg.ToString("00") & ":" & mins.ToString("00")
             calc.decimalToHMS(decDec, deg, mins, secs)
-            currDec.Text = "Dec: " & deg.ToString("#00") & ":" & mins.ToString("00")
+            currDec.Text = "Dec: " & If(decDec < 0, "-", "") & Math.Abs(deg).ToString("#00") & ":" & mins.ToString("00")
 
             If e.Button = Windows.Forms.MouseButtons.Left Then
                 ' The clean chart is copied into bmp2 on every move, which erases the previous
@@ -576,6 +578,7 @@ Partial Public Class frmConstellations
                 GetAllConstellations(findObjectForm.findObjectConst)
                 PopulateConstGrid()
             End If
+            findObjectForm.Dispose()
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "In Sub: " & System.Reflection.MethodInfo.GetCurrentMethod.Name)
         End Try

@@ -177,6 +177,7 @@ Partial Public Class frmConstellations
         Try
             ' The form is captured before the preview dialog opens, so the dialog does not appear
             ' in the capture.
+            If prtFormImage IsNot Nothing Then prtFormImage.Dispose()
             prtFormImage = GetFormImageForPrinting()
 
             prtPreview.Document = pd
@@ -190,6 +191,7 @@ Partial Public Class frmConstellations
 
     Private Sub PrintToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PrintToolStripMenuItem.Click
         Try
+            If prtFormImage IsNot Nothing Then prtFormImage.Dispose()
             prtFormImage = GetFormImageForPrinting()
             prtDialog.AllowSelection = True
             prtDialog.AllowSomePages = True
@@ -226,6 +228,8 @@ Partial Public Class frmConstellations
 
             formGraphics.ReleaseHdc(FormHandle)
             backBuffer_Graphics.ReleaseHdc(OffScreenHDC)
+            formGraphics.Dispose()
+            backBuffer_Graphics.Dispose()
 
             Return backBuffer
         Catch ex As Exception

@@ -136,6 +136,7 @@ Public Class frmFindConstObj
                     End Select
                 End If
 			End If
+			frm.Dispose()
 
 		Catch ex As Exception
 			MsgBox(ex.Message & vbCrLf & "In Sub: " & System.Reflection.MethodInfo.GetCurrentMethod.Name)

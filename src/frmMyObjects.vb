@@ -318,6 +318,8 @@ Public Class frmMyObjects
             ' If any lookup or check below throws, the empty Catch leaves e.Cancel unchanged and
             ' the row is allowed to lose focus.
             Dim row As DataGridViewRow = Me.Best_objectsDataGridView.Rows(e.RowIndex)
+            ' The blank new-row line holds no object until something is typed in it.
+            If row.IsNewRow Then Exit Sub
 
             ' Cleared first so that a row which now passes loses the message left by an earlier
             ' failed check.

@@ -131,7 +131,7 @@ Public Class frmNGCFilter
             x = frmConstellations.lstNGC.Count
 
             For Each r As SelteVanDataSet.ngc2000Row In frmConstellations.lstNGC
-                If classNGC.ChkNGClFilter(r("description").ToString, Convert.ToSingle(r("magnitude")), Convert.ToSingle(r("diameter")), r("type").ToString) = True Then
+                If classNGC.ChkNGClFilter(r("description").ToString, Convert.ToSingle(If(IsDBNull(r("magnitude")), 0, r("magnitude"))), Convert.ToSingle(If(IsDBNull(r("diameter")), 0, r("diameter"))), r("type").ToString) = True Then
                     k = k + 1
                 End If
             Next

@@ -109,6 +109,8 @@ Public Class frmObjectList
                     ' Runs for every bright star, including those outside the constellation. degs
                     ' and mins are reused across rows, and secs is not shown.
                     cCalc.decimalToHMS(Convert.ToDouble(row.Item("dec")), degs, mins, secs)
+                    ' Between 0 and -1 the degrees are 0, so the minutes carry the sign.
+                    If degs = 0 And Convert.ToDouble(row.Item("dec")) < 0 Then mins = -mins
 
                     ' Plain string equality on the code, so the stored code must match _mconstCode
                     ' exactly.
@@ -148,12 +150,12 @@ Public Class frmObjectList
                         ' Herschel rows keep position as text cut at fixed offsets. In "dec",
                         ' characters 0-1 are RA hours and 3-4 are minutes. In "decstr", characters
                         ' 0-2 are signed degrees and 4-5 are minutes. For example, "05 34.5" gives
-                        ' 5 and 34, and "+22 01" gives 22 and 1. Shorter text throws and ends the
-                        ' whole build.
+                        ' 5 and 34, and "+22 01" gives 22 and 1. The minutes take the sign too, so
+                        ' "-00 28" stays south. Shorter text throws and ends the whole build.
                         dec = row("RA").ToString
                         decstr = row("DEC").ToString
                         Dim objs As New constObjectList("Herschel", row("herschelnbr").ToString, row("type").ToString, row("mag").ToString, _
-                                                        Convert.ToInt32(dec.Substring(0, 2)), Convert.ToInt32(dec.Substring(3, 2)), Convert.ToInt32(decstr.Substring(0, 3)), Convert.ToInt32(decstr.Substring(4, 2)), row("notes").ToString)
+                                                        Convert.ToInt32(dec.Substring(0, 2)), Convert.ToInt32(dec.Substring(3, 2)), Convert.ToInt32(decstr.Substring(0, 3)), Convert.ToInt32(decstr.Substring(0, 1) & decstr.Substring(4, 2)), row("notes").ToString)
                         aList.Add(objs)
                     End If
                 Next

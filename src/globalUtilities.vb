@@ -40,13 +40,13 @@ Public Class constObjectList
         Me.notes = pnotes
 
         ' Parts are zero-padded to two digits, so 5 and 7 give "05:07"; a negative degree keeps
-        ' Format's minus sign, as in "-05".
+        ' Format's minus sign, as in "-05", and 0 with negative minutes gives "-00:30".
         Me.raStr = Format(praHr, "00") & ":" &
                    Format(praMins, "00")
         Me.decStr = Format(pdecDeg, "00") & ":" &
-                    Format(pdecMIns, "00")
+                    Format(Math.Abs(pdecMIns), "00")
         If pdecDeg >= 0 Then
-            Me.decStr = "+" & Me.decStr
+            Me.decStr = If(pdecMIns < 0, "-", "+") & Me.decStr
         End If
 
         ' Seconds are 0, so ra holds whole minutes as decimal hours (5h 30m gives 5.5). The

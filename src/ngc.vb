@@ -60,7 +60,7 @@ Public Class NGC
         ' Type codes that are not listed fall to the unknown-type setting.
         Select Case pType
             Case "-"
-                If Not My.Settings.NGCFilter_excludeUnknownSize Then wOK = False
+                If Not My.Settings.NGCFilter_unknown Then wOK = False
             Case "*"
                 If Not My.Settings.NGCFilter_Stars Then wOK = False
             Case "***"
@@ -159,9 +159,8 @@ Public Class NGC
             'trim leading spaces from words including between commas as well as at start of 1st word
             If UBound(wDescrip) > 0 Then
                 For wJ = 0 To UBound(wDescrip)
-                    ' An empty piece, as in "a,,b" or a trailing comma, throws on Substring and
-                    ' the whole decode returns empty.
-                    If wDescrip(wJ).Substring(0, 1) = " " Then wDescrip(wJ) = Mid(wDescrip(wJ), 2)
+                    ' An empty piece, as in "a,,b" or a trailing comma, is skipped below.
+                    If wDescrip(wJ).StartsWith(" ") Then wDescrip(wJ) = Mid(wDescrip(wJ), 2)
                 Next
             End If
 
@@ -184,9 +183,9 @@ Public Class NGC
                 wDescripp = Split(wDescrip(wI), " ")
                 ' A comma piece with no space keeps the comma separator. A multi-word piece is
                 ' broken into words separated by spaces, and the empty words left by double spaces
-                ' are skipped. For example, "pF, S, R" gives tokens pF, S, R each followed by ",
-                ' ".
-                If UBound(wDescripp) = 0 Then
+                ' are skipped, as are empty pieces. For example, "pF, S, R" gives tokens pF, S, R
+                ' each followed by ", ".
+                If UBound(wDescripp) = 0 And wDescrip(wI) <> "" Then
                     wDescripps(wUBound, 0) = wDescrip(wI)
                     If wUBound3 = 0 Then
                         wDescripps(wUBound, 1) = " "

@@ -192,9 +192,9 @@ Public Class objectDescription
                 Else
                     pSign = "+"
                 End If
-                ' The "#00" format keeps the minus sign of a negative value, for example -5 and 30
-                ' give "-05:30".
-                pDecStr = pdegrees.ToString("#00") & ":" & pMinutes.ToString("00")
+                ' The sign is taken from pDec, as the degrees of a value between 0 and -1 are 0:
+                ' -5.5 gives "-05:30" and -0.5 gives "-00:30".
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("#00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.DoubleStar
                 pID = pDr.Item("name").ToString
@@ -226,7 +226,7 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                pDecStr = pdegrees.ToString("#00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("#00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.LX200Star 'a star in the lx200 catalog
 
@@ -256,15 +256,14 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                If pdegrees < 0 Then
-                    pSign = ""
+                If pDec < 0 Then
+                    pSign = "-"
                 Else
                     pSign = "+"
                 End If
-                ' Non-negative degrees get a "+" prefix. Negative degrees already carry "-" from
-                ' the number format, so the sign stays empty for them. For example 7 gives
-                ' "+07:15" and -7 gives "-07:15".
-                pDecStr = pSign & pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
+                ' The sign is taken from pDec, as the degrees of a value between 0 and -1 are 0.
+                ' For example 7.25 gives "+07:15", -7.25 gives "-07:15" and -0.3 gives "-00:18".
+                pDecStr = pSign & Math.Abs(pdegrees).ToString("00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.Caldwell 'a caldwell object
 
@@ -295,7 +294,7 @@ Public Class objectDescription
                 Else
                     pSign = "+"
                 End If
-                pDecStr = pdegrees.ToString("#00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("#00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.Messier 'A messier object
                 pID = pDr.Item("nbr").ToString
@@ -315,7 +314,7 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                pDecStr = pdegrees.ToString("#00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("#00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.Herschel
                 pID = pDr.Item("herschelnbr").ToString
@@ -337,7 +336,7 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                pDecStr = pdegrees.ToString("#00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("#00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.NGC
                 Dim pDiameter As Single
@@ -353,9 +352,9 @@ Public Class objectDescription
                     lv_descript = lv_descript & ", Type: ? "
                 End If
 
-                ' A zero diameter or magnitude is treated as unknown and shown as "?". Otherwise
-                ' "#0.0" gives one decimal, for example 12.34 shows as "12.3".
-                pDiameter = Convert.ToSingle(pDr.Item("diameter"))
+                ' A zero or blank diameter or magnitude is treated as unknown and shown as "?".
+                ' Otherwise "#0.0" gives one decimal, for example 12.34 shows as "12.3".
+                pDiameter = Convert.ToSingle(If(IsDBNull(pDr.Item("diameter")), 0, pDr.Item("diameter")))
 
                 If pDiameter <> 0 Then
                     lv_descript = lv_descript & ", Diam: " & Convert.ToSingle(pDr.Item("diameter")).ToString("#0.0")
@@ -363,7 +362,7 @@ Public Class objectDescription
                     lv_descript = lv_descript & ", Diam: ?"
                 End If
 
-                If Convert.ToSingle(pDr.Item("magnitude")) <> 0 Then
+                If Convert.ToSingle(If(IsDBNull(pDr.Item("magnitude")), 0, pDr.Item("magnitude"))) <> 0 Then
                     lv_descript = lv_descript & ", Mag: " & Convert.ToSingle(pDr.Item("magnitude")).ToString("#0.0")
                 Else
                     lv_descript = lv_descript & ", Mag: ?"
@@ -385,12 +384,12 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                If pdegrees < 0 Then
-                    pSign = ""
+                If pDec < 0 Then
+                    pSign = "-"
                 Else
                     pSign = "+"
                 End If
-                pDecStr = pSign & pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
+                pDecStr = pSign & Math.Abs(pdegrees).ToString("00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.Planet
                 'convert coordinates to a string value
@@ -398,12 +397,12 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                If pdegrees < 0 Then
-                    pSign = ""
+                If pDec < 0 Then
+                    pSign = "-"
                 Else
                     pSign = "+"
                 End If
-                pDecStr = pSign & pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
+                pDecStr = pSign & Math.Abs(pdegrees).ToString("00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.BrightStar
                 'does it have a name
@@ -431,7 +430,7 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                pDecStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("00") & ":" & pMinutes.ToString("00")
 
             Case objectDescType.TychoStar
 
@@ -444,7 +443,7 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                pDecStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("00") & ":" & pMinutes.ToString("00")
 
 
             Case objectDescType.VarStar
@@ -471,7 +470,7 @@ Public Class objectDescription
                 pRAStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
                 lclCalcs.decimalToHMS(pDec, pdegrees, pMinutes, pseconds)
 
-                pDecStr = pdegrees.ToString("00") & ":" & pMinutes.ToString("00")
+                pDecStr = If(pDec < 0, "-", "") & Math.Abs(pdegrees).ToString("00") & ":" & pMinutes.ToString("00")
 
             ' NoObject and any other value give a placeholder text and "?" for both coordinates.
             Case Else

@@ -195,7 +195,8 @@ Dim pValTime As Date
 
     Try
         ' A fixed date is prefixed so a time-only string parses. Day and month are both 1, so the
-        ' date reads the same in either day/month order.
+        ' date reads the same in either day/month order. The date alone is no time.
+        If Trim(pstrVal) = "" Then Return False
         pValTime = CDate("1/1/2000 " & pstrVal)
         pHr = DatePart("h", pValTime)
         pMin = DatePart("n", pValTime)

@@ -159,6 +159,7 @@ INSERT INTO gcvs_stars VALUES (5, 6.3, 6.8, 12, 21, 21, '-', 62, 17, 'T Cru', 'C
 INSERT INTO lx200_stars VALUES ('Betelgeuse', 5, 55.2, '+', 7, 24, 0.5, 'ORI', 58, 1, 1, 0);
 INSERT INTO lx200_stars VALUES ('Rigel', 5, 14.5, '-', 8, 12, 0.1, 'ORI', 57, 1, 0, 1);
 INSERT INTO lx200_stars VALUES ('Bellatrix', 5, 25.1, '+', 6, 21, 1.6, 'ORI', 56, 0, 0, 0);
+INSERT INTO lx200_stars VALUES ('Mintaka', 5, 32.0, '-', 0, 18, 2.2, 'ORI', 59, 1, 0, 1);
 INSERT INTO lx200_stars VALUES ('Alpheratz', 0, 8.4, '+', 29, 5, 2.1, 'AND', 1, 1, 0, 0);
 INSERT INTO lx200_stars VALUES ('Mirach', 1, 9.7, '+', 35, 37, 2.1, 'AND', 3, 0, 0, 0);
 INSERT INTO lx200_stars VALUES ('Unukalhai', 15, 44.3, '+', 6, 26, 2.6, 'SER', 170, 1, 0, 0);
@@ -191,7 +192,7 @@ INSERT INTO caldwell VALUES (99, '', 'CRU', 'DN', 12, 53.0, -62, 30, 0.0, '400x3
 INSERT INTO ngc2000 VALUES ('1976', 'NB', 5, 35.3, -5, 23, '', 'ORI', 90.0, 4.0, 'v', '!!! Theta Ori and the great neb', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 1976);
 INSERT INTO ngc2000 VALUES ('1981', 'OC', 5, 35.2, -4, 26, '', 'ORI', 25.0, 4.2, 'v', 'B, L, lC', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 1981);
 INSERT INTO ngc2000 VALUES ('2022', 'PL', 5, 42.1, 9, 5, '', 'ORI', 0.3, 11.6, 'v', 'pB, S, R', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 2022);
-INSERT INTO ngc2000 VALUES ('2024', 'NB', 5, 41.9, -1, 51, '', 'ORI', 30.0, 0.0, 'v', 'F, eL, neb', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 2024);
+INSERT INTO ngc2000 VALUES ('2024', 'NB', 5, 41.9, -1, 51, '', 'ORI', 30.0, NULL, 'v', 'F, eL, neb', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 2024);
 INSERT INTO ngc2000 VALUES ('2112', 'OC', 5, 53.9, 0, 24, '', 'ORI', 11.0, 9.1, 'v', 'pF, L, iR', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 2112);
 INSERT INTO ngc2000 VALUES ('224', 'GX', 0, 42.7, 41, 16, '', 'AND', 178.0, 3.5, 'v', '!!! eeB, eL, vmE', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 224);
 INSERT INTO ngc2000 VALUES ('752', 'OC', 1, 57.8, 37, 41, '', 'AND', 50.0, 5.7, 'v', 'vL, pRi, lC', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 752);
@@ -202,7 +203,7 @@ INSERT INTO ngc2000 VALUES ('6611', 'C+N', 18, 18.8, -13, 47, '', 'SER', 8.0, 6.
 INSERT INTO ngc2000 VALUES ('5921', 'GX', 15, 21.9, 5, 4, '', 'SER', 4.9, 10.8, 'v', 'pB, L, R', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 5921);
 INSERT INTO ngc2000 VALUES ('4755', 'OC', 12, 53.6, -60, 20, '', 'CRU', 10.0, 4.2, 'v', '!!! kappa Cru, cl, vB, L', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 4755);
 INSERT INTO ngc2000 VALUES ('4609', 'OC', 12, 42.3, -62, 58, '', 'CRU', 5.0, 6.9, 'v', 'Cl, pL, lC', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 4609);
-INSERT INTO ngc2000 VALUES ('4103', 'OC', 12, 6.7, -61, 15, '', 'CRU', 0.0, 7.4, 'v', 'Cl, pRi, lC', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 4103);
+INSERT INTO ngc2000 VALUES ('4103', 'OC', 12, 6.7, -61, 15, '', 'CRU', NULL, 7.4, 'v', 'Cl, pRi, lC', 'N', '', 0, 0, '', '', '', '', '', '', '', '', 4103);
 INSERT INTO ngc_types VALUES ('GX', 'Galaxy');
 INSERT INTO ngc_types VALUES ('OC', 'Open star cluster');
 INSERT INTO ngc_types VALUES ('GB', 'Globular star cluster');
@@ -251,6 +252,9 @@ INSERT INTO ngc_descriptions VALUES ('eeB', 'excessively bright');
 INSERT INTO ngc_descriptions VALUES ('!', 'remarkable');
 INSERT INTO ngc_descriptions VALUES ('!!', 'very remarkable');
 INSERT INTO ngc_descriptions VALUES ('!!!', 'magnificent');
+INSERT INTO planets VALUES (4, 'Mars', 1.381, 1.666, 3.5, 25.1, -2.9, 'The red planet');
+INSERT INTO planets VALUES (5, 'Jupiter', 4.95, 5.46, 29.8, 50.1, -2.9, 'Largest planet');
+INSERT INTO planets VALUES (0, 'Moon', 0.983, 1.017, 1764.0, 2010.0, -12.7, 'Earth''s satellite');
 INSERT INTO object_image_types VALUES ('Messier', 'Messier catalogue');
 INSERT INTO object_image_types VALUES ('Caldwell', 'Caldwell catalogue');
 INSERT INTO object_image_types VALUES ('NGC', 'New General Catalogue');

@@ -45,6 +45,10 @@ Public Class CalculationAndValidationTests
         Assert.Equal(2020, year)
         Assert.False(validation.utlValidDate("1850-06-15", d, day, month, year, err))
         Assert.StartsWith("Date must be between years", err)
+        Dim hour, minute As Integer
+        Assert.True(validation.utlValidTime("2:30 PM", hour, minute))
+        Assert.Equal({14, 30}, {hour, minute})
+        Assert.False(validation.utlValidTime(" ", hour, minute))
     End Sub
 
 End Class

@@ -13,7 +13,7 @@ Public Class CatalogueDataTests
         Assert.Equal(30, basSQLGetAllTableData.GetAllBrightestStarsAsDataTable.Rows.Count)
         Assert.Equal(9, basSQLGetAllTableData.GetAllBestDoubleStarsAsDataTable.Rows.Count)
         Assert.Equal(5, basSQLGetAllTableData.GetAllVariableStarsAsDataTable.Rows.Count)
-        Assert.Equal(8, basSQLGetAllTableData.GetAllLX200StarsAsDataTable.Rows.Count)
+        Assert.Equal(9, basSQLGetAllTableData.GetAllLX200StarsAsDataTable.Rows.Count)
         Assert.Equal(8, basSQLGetAllTableData.getAllMessierAsDataTable.Rows.Count)
         Assert.Equal(6, basSQLGetAllTableData.getAllCaldwellAsDataTable.Rows.Count)
         Assert.Equal(9, basSQLGetAllTableData.getAllHerschelAsDataTable.Rows.Count)
@@ -35,6 +35,13 @@ Public Class CatalogueDataTests
         Assert.Single(table.Rows)
         Assert.Equal("Andromeda", table(0).name)
         Assert.Equal("Y", table(0).span_ra_0hr_yn)
+    End Sub
+
+    <Fact>
+    Public Sub Planets_LeaveOutTheMoonUnlessAsked()
+        Dim names = Function(includeMoon As Boolean) basSQLGetAllTableData.GetAllPlanetsAsDataTable(includeMoon).Rows.Cast(Of DataRow).Select(Function(r) r("name").ToString)
+        Assert.Equal({"Mars", "Jupiter", "Moon"}, names(True))
+        Assert.Equal({"Mars", "Jupiter"}, names(False))
     End Sub
 
     <Fact>

@@ -72,6 +72,33 @@ Public Class ChartJobTests
             Raise("picConstVis_DoubleClick", EventArgs.Empty)
             Assert.Equal(whole, form.lblCurrObjTychoStars.Text)
         Next
+        ' A box from just east of Mirach (1h 10m) across 0h keeps Mirach, as a bright and a Tycho-2 star.
+        Dim mirach As Point = PlottedAt("Star Name: Mirach"), alpheratz As Point = PlottedAt("Star Name: Alpheratz")
+        Raise("picConstVis_MouseDown", Mouse(mirach.X - 10, mirach.Y - 20, MouseButtons.Left))
+        Raise("picConstVis_MouseMove", Mouse(alpheratz.X + 60, alpheratz.Y + 20, MouseButtons.Left))
+        Raise("picConstVis_MouseUp", Mouse(alpheratz.X + 60, alpheratz.Y + 20, MouseButtons.Left))
+        Try
+            PlottedAt("Star Name: Mirach")
+            PlottedAt("Tycho-2 Star, Vis. Mag: 2.05")
+        Finally
+            Raise("picConstVis_DoubleClick", EventArgs.Empty)
+        End Try
+    End Sub
+
+    ''' <summary>Mintaka lies 18' south of the equator: each catalogue plots it there, and the pointer reads it so.</summary>
+    <Fact>
+    Public Sub JustSouthOfTheEquator_IsPlottedAndReadSouth()
+        Dim form As frmConstellations = MainWindow()
+        form.ShowLX200AlignStars.PerformClick()
+        Try
+            ChooseConstellation("ORI")
+            Dim star As Point = PlottedAt("Star Name: Mintaka")
+            Assert.Equal(star.Y, PlottedAt("LX200 Align Star Mintaka").Y)
+            Raise("picConstVis_MouseMove", Mouse(star.X, star.Y))
+            Assert.Equal("Dec: -00:18", form.currDec.Text)
+        Finally
+            form.ShowLX200AlignStars.PerformClick()
+        End Try
     End Sub
 
     <Fact>

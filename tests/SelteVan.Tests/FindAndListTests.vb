@@ -16,7 +16,7 @@ Public Class FindAndListTests
     <Fact>
     Public Sub ListOfValues_ListsEachTypesRowsWithNumberAndConstellationFirst()
         For Each expected In {("MESSIER", 8, "42/ORI"), ("CALDWELL", 6, "94/CRU"), ("NGC", 15, "1976/ORI"), ("HERSCHEL", 9, "H 28 IV/ORI"),
-                               ("ALIGN STAR", 5, "1/AND"), ("BEST OBJECT", 1, "Trapezium/ORI"), ("STAR NAME", 30, "Rigel/ORI")}
+                               ("ALIGN STAR", 6, "1/AND"), ("BEST OBJECT", 1, "Trapezium/ORI"), ("STAR NAME", 30, "Rigel/ORI")}
             Dim form As frmLOV = Lov(expected.Item1)
             Dim rows = form.dgvLOV.Rows.Cast(Of DataGridViewRow).ToList
             Assert.Equal(expected.Item2, rows.Count)
@@ -73,6 +73,9 @@ Public Class FindAndListTests
         Assert.Equal(5, sources().FindAll(Function(s) s = "NGC").Count)
         Assert.Equal(1, sources().FindAll(Function(s) s = "My Object").Count)
         Assert.DoesNotContain("Caldwell", sources())
+        ' Mintaka lies 18' south of the equator.
+        Dim mintaka = list.dgrdConstObjects.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("nbr").Value.ToString = "Mintaka")
+        Assert.Equal("-00:18", mintaka.Cells("decStr").Value)
         list.showMessier.PerformClick()
         Application.DoEvents()
         Assert.DoesNotContain("Messier", sources())

@@ -21,10 +21,13 @@ Public Class NGCFilterTests
                                        filter.Close()
                                    End Sub
             main.ShowNGC.PerformClick()
+            ' NGC 2024's magnitude is blank in the catalogue: it is drawn, and so are the objects after it.
+            Assert.Empty(MessagesWhile(Sub() ChooseConstellation("ORI")))
+            Assert.Equal("NGC: 5", main.lblCurrObjNGC.Text)
             ChooseConstellation("AND")
             Assert.Equal("NGC: 4", main.lblCurrObjNGC.Text)
             check.Start()
-            main.btnNGCFilter.PerformClick()
+            Assert.Empty(MessagesWhile(Sub() main.btnNGCFilter.PerformClick()))
             Application.DoEvents()
             ' Three of the fifteen seeded NGC objects are galaxies; two of them lie in Andromeda.
             Assert.Equal("3 20", estimate)
@@ -82,6 +85,18 @@ Public Class NGCFilterTests
         Finally
             My.Settings.Reset()
         End Try
+    End Sub
+
+    <Fact>
+    Public Sub Decode_ReadsADescriptionWithDoubleOrLeadingSpacesAsWithOne()
+        MainWindow()
+        Dim ngc As New NGC, type As String = "", plain As String = "", spaced As String = ""
+        ngc.GetNGCDecodes("GX", type, "pB S", plain)
+        Assert.Contains("small", plain)
+        For Each description In {"pB  S", " pB S"}
+            ngc.GetNGCDecodes("GX", type, description, spaced)
+            Assert.Equal({"Galaxy", plain}, {type, spaced})
+        Next
     End Sub
 
     ''' <summary>

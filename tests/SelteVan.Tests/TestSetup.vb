@@ -54,6 +54,28 @@ Public Module TestSetup
         Throw New InvalidOperationException(prefix & " is not on the chart")
     End Function
 
+    ''' <summary>
+    ''' Takes a step as the user does and answers each message box it shows with OK; returns their
+    ''' messages, so that an error a handler reports fails the test instead of waiting for the user.
+    ''' </summary>
+    Public Function MessagesWhile(userStep As Action) As List(Of String)
+        Dim shown As New List(Of String)
+        Dim answer As New Timer With {.Interval = 200}
+        AddHandler answer.Tick, Sub()
+                                    For Each box As Form In Application.OpenForms.Cast(Of Form).Where(Function(f) f.GetType.Name = "MessageBoxForm").ToList
+                                        shown.Add(box.GetType.GetField("msgbox_text", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).GetValue(box).ToString)
+                                        box.Close()
+                                    Next
+                                End Sub
+        answer.Start()
+        Try
+            userStep()
+        Finally
+            answer.Stop()
+        End Try
+        Return shown
+    End Function
+
     ''' <summary>How many pixels of the chart differ from its background colour.</summary>
     Public Function ChartPixels(form As frmConstellations) As Integer
         Dim back As Integer = form.bmpChart.GetPixel(0, 0).ToArgb
