@@ -20,9 +20,9 @@ Public Class NGCFilterTests
                                        estimate = filter.txtEstimateTotal.Text & " " & filter.txtEstimatePcnt.Text
                                        filter.Close()
                                    End Sub
-            main.ShowNGC.PerformClick()
             ' NGC 2024's magnitude is blank in the catalogue: it is drawn, and so are the objects after it.
-            Assert.Empty(MessagesWhile(Sub() ChooseConstellation("ORI")))
+            ChooseConstellation("ORI")
+            Assert.Empty(MessagesWhile(AddressOf main.ShowNGC.PerformClick))
             Assert.Equal("NGC: 5", main.lblCurrObjNGC.Text)
             ChooseConstellation("AND")
             Assert.Equal("NGC: 4", main.lblCurrObjNGC.Text)
@@ -35,7 +35,7 @@ Public Class NGCFilterTests
             Assert.Equal("NGC: 2", main.lblCurrObjNGC.Text)
         Finally
             My.Settings.Reset()
-            main.ShowNGC.PerformClick()
+            MessagesWhile(AddressOf main.ShowNGC.PerformClick)
         End Try
     End Sub
 
