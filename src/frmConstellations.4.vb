@@ -360,8 +360,8 @@ Partial Public Class frmConstellations
             If g_span_0hrs Then
                 ' In the wrapped case the chart covers RA from pRAMax up to 24 and from 0 up to
                 ' pRaMin. The widening therefore lowers pRAMax by 0.5 and raises pRaMin by 0.5
-                ' before rounding. The 0.5 check keeps the argument to CByte non-negative, because a value
-                ' that rounds below zero is outside the Byte range and raises an
+                ' before rounding. The 0.5 check keeps the argument to CByte non-negative, because
+                ' a value that rounds below zero is outside the Byte range and raises an
                 ' OverflowException.
                 If pRAMax <= 0.5 Then
                     raMaxPos = 0

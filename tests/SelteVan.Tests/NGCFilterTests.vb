@@ -27,7 +27,7 @@ Public Class NGCFilterTests
             ChooseConstellation("AND")
             Assert.Equal("NGC: 4", main.lblCurrObjNGC.Text)
             check.Start()
-            Assert.Empty(MessagesWhile(Sub() main.btnNGCFilter.PerformClick()))
+            Assert.Empty(MessagesWhile(AddressOf main.btnNGCFilter.PerformClick))
             Application.DoEvents()
             ' Three of the fifteen seeded NGC objects are galaxies; two of them lie in Andromeda.
             Assert.Equal("3 20", estimate)
