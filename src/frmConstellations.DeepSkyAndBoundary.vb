@@ -21,7 +21,6 @@ Partial Public Class frmConstellations
         Dim oCalc As New calculations
         ' decMin receives the RA in decimal hours and decSex the dec in decimal degrees.
         Dim decMin, decSex As Double            'decimal representation of ra and dec
-        Dim raMin, raSex As Double
         Dim messierNo As String                 'the Messier nbr
         Dim chartObjPos As New frmConstellations.AllChartObjectPositions
         Dim lstDescr As New objectDescription
@@ -104,7 +103,6 @@ Partial Public Class frmConstellations
     Private Sub DrawMyObjects(ByVal p_const_code As String)
         Dim oCalc As New calculations
         Dim decMin, decSex As Double
-        Dim raMin, raSex As Double
         Dim catNbr As String
         Dim chartObjPos As New frmConstellations.AllChartObjectPositions
         Dim lstDescr As New objectDescription
@@ -172,7 +170,6 @@ Partial Public Class frmConstellations
         'p_const_code = constellatio code to identify the caldwell objects
         Dim oCalc As New calculations
         Dim decMin, decSex As Double            'decimal representation of ra and dec
-        Dim raMin, raSex As Double
         Dim caldNo As String                    'the caldwell nbr
         Dim chartObjPos As New frmConstellations.AllChartObjectPositions
         Dim lstDescr As New objectDescription
@@ -235,7 +232,6 @@ Partial Public Class frmConstellations
         'p_const_code = constellation code to identify the NGC objects
         Dim oCalc As New calculations           'calculations object
         Dim decMin, decSex As Double            'decimal representation of ra and dec
-        Dim raMin, raSex As Double              'decimal representation of ra and dec
         Dim ngcNo As String                     'the NGC nbr (number only - type = -99 to force display of number only)
         Dim objType As String                   'object name/type
         Dim chartObjPos As New frmConstellations.AllChartObjectPositions
@@ -323,7 +319,6 @@ Partial Public Class frmConstellations
         'p_highlight = draw with a highlighted box around
         Dim xra As Double = 0       'used if the chart spans across 0 hrs.
         Dim typ As String
-        Dim spectral_type As String
         Dim xx As Integer = 0       ' screen x-coordinat
         Dim yy As Integer = 0       ' screen y-coordinta
         Dim catNo As String
@@ -403,7 +398,6 @@ Partial Public Class frmConstellations
         Dim aa As Integer                       'increment
         Dim xra As Double
         Dim x1, y1, x2, y2 As Integer          'x, y coordinates
-        Dim i_highlight_const As Integer        '>0 will cause highlighting the const boundary (passed from DrawChartImage)
         Try
             'get each coordinate pair and plot the x,y coords
             If g_nbr_pts = 0 Then
@@ -472,11 +466,9 @@ Partial Public Class frmConstellations
         Dim cCalc As New calculations
         Dim d1, d2 As Integer   'these are used to hold the d portion of dms to be used for a modulo 15 calculation
         'other variables
-        Dim icnt As Integer
-        Dim dbl As Double
         Dim min1, min2 As Integer
         Dim sec1 As Double
-        Dim min, sec As Double
+        Dim sec As Double
         Try
             ' With no boundary points every scaling value, axis sizes included, is left as it was.
             If g_nbr_pts = 0 Then

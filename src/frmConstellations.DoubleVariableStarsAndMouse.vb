@@ -405,7 +405,6 @@ Partial Public Class frmConstellations
         Dim deg, mins As Integer
         Dim secs As Double
         Dim lXLow, lXHigh, lYLow, lYHigh As Integer
-        Dim rectChart As Rectangle
 
         Try
             CurrentObject.CurrentObjectConst = ""

@@ -237,7 +237,6 @@ Partial Public Class frmConstellations
         ' Get all constellation boundary points
         Dim theDataTable As DataTable
         Dim rec As DataRow
-        Dim iCount As Integer
         theDataTable = basSQLGetAllTableData.GetConstBoundaryPointsAsDataTable
 
         lstConstBoundaryPoints = New ArrayList(theDataTable.Rows.Count)
@@ -337,7 +336,6 @@ Partial Public Class frmConstellations
     Private Sub drawConstellation(ByVal pCode As String, ByRef pName As String, ByVal pSpanRA0HrYN As String, Optional ByVal pZoom As Boolean = False)
         'Draws the constellation
         Dim lStarMag As Integer
-        Dim NewFontSize As Integer
         Try
 
             If bmpChartGraphics IsNot Nothing Then bmpChartGraphics.Dispose()
@@ -685,7 +683,6 @@ Partial Public Class frmConstellations
         Dim hra As Double = 0 'declared as a double otherwise it get rounded when it is converted
         Dim hdecl As Double = 0
         Dim hnbr As String = ""
-        Dim hmag As String
         Dim objIDStr As String
         Dim ChartObjPos As New AllChartObjectPositions
 

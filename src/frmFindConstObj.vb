@@ -144,7 +144,6 @@ Public Class frmFindConstObj
 	End Sub
 
 	Private Sub cmdOK_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles cmdOK.Click
-		Dim strFilter As String = ""
 
 		Try
             ' The constellation is not checked and may be empty. On failure the outputs are reset

@@ -31,7 +31,6 @@ Public Class frmMyObjects
     ''' </summary>
     Private Sub frmMyObjects_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Try
-            Dim iSettings As New dataUtils
 
             Me.Best_objectsTableAdapter.Fill(Me.MyObjectsDataSet.best_objects)
 
@@ -50,7 +49,6 @@ Public Class frmMyObjects
     Private Sub Best_objectsDataGridView_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles Best_objectsDataGridView.CellValidating
         Try
             Dim iErrorText As String = ""
-            Dim iBad As Boolean = False
             ' Cleared first so that a corrected value removes an earlier error icon.
             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = Nothing
             ' FormattedValue is the text being committed, not the stored Value yet. For the two

@@ -88,7 +88,6 @@ Public Class frmObjectList
         ' With no catalogue checked or nothing in the constellation, this stays empty and the grid
         ' shows no rows.
         Dim aList As List(Of constObjectList) = New List(Of constObjectList)
-        Dim IDTable As New DataTable
         Dim dec As String = ""
         Dim decstr As String = ""
         Try

@@ -111,12 +111,10 @@ Public Class objectDescription
         ' given object type. Each case reads its own column names, so the row must come from the
         ' matching catalogue table.
         Dim lclCalcs As calculations
-        Dim pStr As String
         Dim pRAStr As String
         Dim pDecStr As String
         Dim pstrlName As String
         Dim pstrlDesc As String
-        Dim pstrl As String
         Dim pnewDescrip As String
         Dim lv_descript As String
         Dim pAlignStar As Integer
@@ -125,8 +123,6 @@ Public Class objectDescription
         Dim pseconds As Double
         Dim pSign As String
         Dim pNGCType As String
-        Dim plocName As String
-        Dim plocDec As String
         Dim pNGCDesc As String
         Dim pHold As String
         Dim pID As String
@@ -136,11 +132,9 @@ Public Class objectDescription
         ' description, so those properties come out as empty strings.
         pID = ""
         pstrlName = ""
-        pstrl = ""
         pstrlDesc = ""
         lv_descript = ""
         pnewDescrip = ""
-        pstr = ""
         pSign = ""
         pdegrees = 0
         pMinutes = 0
@@ -148,8 +142,6 @@ Public Class objectDescription
         pNGCType = ""
         lclCalcs = New calculations
         Dim pNGC As New NGC
-        plocName = ""
-        plocDec = ""
         pNGCDesc = ""
 
         ' Any failure, such as a missing column or a DBNull passed to Convert.ToSingle, lands in

@@ -138,7 +138,6 @@ End Function
 
 Public Shared Function utlValidDate(ByVal pstrVal As Object, ByRef Pdate As Date, ByRef Pday As Integer, ByRef pMonth As Integer, ByRef pYear As Integer, ByRef pErrStr As String) As Boolean
 
-Dim pValDate As Date
 
 ' The general message is kept only if an exception escapes the checks below; each explicit failure
 ' overwrites it.
@@ -190,7 +189,6 @@ Public Shared Function utlValidTime(ByVal pstrVal As String, ByRef pHr As Intege
 'the time broken down in hours and minutes.
 
 
-Dim pSeconds As Integer
 Dim pValTime As Date
 
     Try
