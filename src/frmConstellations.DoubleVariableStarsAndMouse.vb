@@ -22,28 +22,28 @@ Partial Public Class frmConstellations
         Dim magnitude As Double
         Dim name As String
         Dim raDec As Double
-        Dim syn As String = ""
+        Dim decstatus As String = ""
         Dim calc As New calculations
         name = ""
         magnitude = 0
 
         Try
             Dim InRange As Boolean
-            Dim ObjectLimits As AllChartObjectPositions = New AllChartObjectPositions
+            Dim objChartStruct As AllChartObjectPositions = New AllChartObjectPositions
             Dim objDescription As objectDescription = New objectDescription
 
             'assume the user does not ant to see any bdouble stars
             BestDoubleStarsCt = 0
 
-            ' syn is "-" when the whole range is at or south of 0, "+" when at or north of 0, and
+            ' decstatus is "-" when the whole range is at or south of 0, "+" when at or north of 0, and
             ' "+/-" when it straddles the equator. It picks which set of declination tests is
             ' used.
             If pDecMin <= 0 And pDecMax <= 0 Then
-                syn = "-"
+                decstatus = "-"
             ElseIf pDecMin >= 0 And pDecMax >= 0 Then
-                syn = "+"
+                decstatus = "+"
             Else
-                syn = "+/-"
+                decstatus = "+/-"
             End If
 
             ' When the chart crosses 0h, pRAMax is the evening-side start and pRaMin the
@@ -109,7 +109,7 @@ Partial Public Class frmConstellations
                 If objDoubleStar("dec_sign").ToString = "-" Then decDec = -Abs(decDec)
                 name = objDoubleStar("name").ToString
                 magnitude = objDoubleStar("mag1").ToString
-                If syn = "-" Or syn = "+" Then
+                If decstatus = "-" Or decstatus = "+" Then
                     If g_span_0hrs Then
                         'if the graph crosses the 0hrs ra and the dec lines the same side of 0 (eg both in the +, or both in the - areas).
                         'Just check that the RA and the dec are within limits given the 0 hrs crossing
@@ -149,15 +149,15 @@ Partial Public Class frmConstellations
                 ' BestDoubleStarsCt counts only the stars that passed.
                 If InRange Then
                     BestDoubleStarsCt = BestDoubleStarsCt + 1
-                    DrawConstellationObject("DS", CDbl(raDec), CDbl(decDec), ObjectLimits.Xpos, ObjectLimits.YPos, CType(magnitude, Integer), 0, "")
+                    DrawConstellationObject("DS", CDbl(raDec), CDbl(decDec), objChartStruct.Xpos, objChartStruct.YPos, CType(magnitude, Integer), 0, "")
                     objDescription.SetDescription(objectDescription.objectDescType.DoubleStar, CType(raDec, Double), CType(decDec, Double), objDoubleStar)
-                    ObjectLimits.description = objDescription.description
-                    ObjectLimits.descriptionWithBreakOnNotes = objDescription.descriptionWithNotesBreak
-                    ObjectLimits.ObjType = objectDescription.objectDescType.DoubleStar
-                    ObjectLimits.RA = objDescription.ra
-                    ObjectLimits.Dec = objDescription.dec
-                    ObjectLimits.ID = objDescription.ID
-                    gChartObjPos.Add(ObjectLimits)
+                    objChartStruct.description = objDescription.description
+                    objChartStruct.descriptionWithBreakOnNotes = objDescription.descriptionWithNotesBreak
+                    objChartStruct.ObjType = objectDescription.objectDescType.DoubleStar
+                    objChartStruct.RA = objDescription.ra
+                    objChartStruct.Dec = objDescription.dec
+                    objChartStruct.ID = objDescription.ID
+                    gChartObjPos.Add(objChartStruct)
                 End If
             Next
         Catch ex As Exception
@@ -179,25 +179,25 @@ Partial Public Class frmConstellations
         Dim magnitude As Double
         Dim name As String
         Dim raDec As Double
-        Dim syn As String = ""
+        Dim decstatus As String = ""
         Dim calc As New calculations
         name = ""
         magnitude = 0
 
         Try
             Dim InRange As Boolean
-            Dim ObjectLimits As AllChartObjectPositions = New AllChartObjectPositions
+            Dim objChartStruct As AllChartObjectPositions = New AllChartObjectPositions
             Dim objDescription As objectDescription = New objectDescription
 
             'assume the user does not want to see any variable stars
             GCVSCt = 0
 
             If pDecMin <= 0 And pDecMax <= 0 Then
-                syn = "-"
+                decstatus = "-"
             ElseIf pDecMin >= 0 And pDecMax >= 0 Then
-                syn = "+"
+                decstatus = "+"
             Else
-                syn = "+/-"
+                decstatus = "+/-"
             End If
 
             If g_span_0hrs Then
@@ -250,7 +250,7 @@ Partial Public Class frmConstellations
                     calc.HMStoDecimal(degs, objVarStar("dec_mins"), 0, decDec)
                     If objVarStar("dec_sign").ToString = "-" Then decDec = -Abs(decDec)
                     InRange = False
-                    If syn = "-" Or syn = "+" Then
+                    If decstatus = "-" Or decstatus = "+" Then
                         If g_span_0hrs Then
                             'if the graph crosses the 0hrs ra and the dec lines the same side of 0 (eg both in the +, or both in the - areas).
                             'Just check that the RA and the dec are within limits given the 0 hrs crossing
@@ -285,15 +285,15 @@ Partial Public Class frmConstellations
                     End If
                     If InRange Then
                         GCVSCt = GCVSCt + 1
-                        DrawConstellationObject("VS", CDbl(raDec), CDbl(decDec), ObjectLimits.Xpos, ObjectLimits.YPos, CType(magnitude, Integer), 0, "")
+                        DrawConstellationObject("VS", CDbl(raDec), CDbl(decDec), objChartStruct.Xpos, objChartStruct.YPos, CType(magnitude, Integer), 0, "")
                         objDescription.SetDescription(objectDescription.objectDescType.VarStar, CType(raDec, Double), CType(decDec, Double), objVarStar)
-                        ObjectLimits.description = objDescription.description
-                        ObjectLimits.descriptionWithBreakOnNotes = objDescription.descriptionWithNotesBreak
-                        ObjectLimits.ObjType = objectDescription.objectDescType.VarStar
-                        ObjectLimits.RA = objDescription.ra
-                        ObjectLimits.Dec = objDescription.dec
-                        ObjectLimits.ID = objDescription.ID
-                        gChartObjPos.Add(ObjectLimits)
+                        objChartStruct.description = objDescription.description
+                        objChartStruct.descriptionWithBreakOnNotes = objDescription.descriptionWithNotesBreak
+                        objChartStruct.ObjType = objectDescription.objectDescType.VarStar
+                        objChartStruct.RA = objDescription.ra
+                        objChartStruct.Dec = objDescription.dec
+                        objChartStruct.ID = objDescription.ID
+                        gChartObjPos.Add(objChartStruct)
                     End If
                 End If
             Next
@@ -308,37 +308,37 @@ Partial Public Class frmConstellations
     ''' the figure's path.
     ''' </summary>
     Private Sub DrawConstFigure(ByVal pConstCode As String)
-        Dim decFrom, raRaFrom, raRaFrom1 As Double
-        Dim raRa As Integer
+        Dim decFrom, raFrom, raFrom1 As Double
+        Dim penFlag As Integer
         Dim Xpos, Ypos As Integer
 
         Try
             For Each constFig As SelteVanDataSet.constellation_shapesRow In lstConstShapes
                 If constFig(0).ToString = pConstCode Then
-                    raRa = constFig(1).ToString
-                    raRaFrom = CDbl(constFig(2).ToString)
+                    penFlag = constFig(1).ToString
+                    raFrom = CDbl(constFig(2).ToString)
                     decFrom = CDbl(constFig(3).ToString)
 
                     If g_span_0hrs = True Then
-                        'due to 0hrs spanning, move every raRaFrom below 12 hrs from const_shapes up by 24 hrs
-                        If raRaFrom < 12.0 Then
-                            raRaFrom1 = raRaFrom + 24
+                        'due to 0hrs spanning, move every raFrom below 12 hrs from const_shapes up by 24 hrs
+                        If raFrom < 12.0 Then
+                            raFrom1 = raFrom + 24
                         Else
-                            raRaFrom1 = raRaFrom
+                            raFrom1 = raFrom
                         End If
 
                         'now get the pixel position and draw a line
-                        Xpos = CInt(g_x_axis_size - (raRaFrom1 - g_max_ra) * 60 * g_pxls_ra_min + GRID_MARGIN)
+                        Xpos = CInt(g_x_axis_size - (raFrom1 - g_max_ra) * 60 * g_pxls_ra_min + GRID_MARGIN)
                     Else
-                        raRaFrom1 = raRaFrom
-                        Xpos = CInt(g_x_axis_size - (raRaFrom1 - g_min_ra) * 60 * g_pxls_ra_min + GRID_MARGIN)
+                        raFrom1 = raFrom
+                        Xpos = CInt(g_x_axis_size - (raFrom1 - g_min_ra) * 60 * g_pxls_ra_min + GRID_MARGIN)
                     End If
 
                     ' Declination grows upward: Y falls as dec rises above g_min_dec, by 60 times
                     ' g_pxls_dec_min per degree.
                     Ypos = CInt(g_y_axis_size + GRID_MARGIN - (decFrom - g_min_dec) * 60 * g_pxls_dec_min)
 
-                    If raRa = 1 Then
+                    If penFlag = 1 Then
                         'move to
                         drg.VALRILINCurrentX = Xpos
                         drg.VALRILINCurrentY = Ypos
@@ -446,13 +446,11 @@ Partial Public Class frmConstellations
 
             lXLow = CInt(e.X) - 6
             lXHigh = CInt(e.X) + 6
-            ' Screen Y grows downward, so Y - 6 is the smaller bound. It is passed in the lyLow
-            ' position of CheckForMouseObject. Any object within 6 pixels each way counts as a
-            ' hit.
-            lYHigh = CInt(e.Y) - 6
-            lYLow = CInt(e.Y) + 6
+            ' Any object within 6 pixels each way counts as a hit.
+            lYLow = CInt(e.Y) - 6
+            lYHigh = CInt(e.Y) + 6
 
-            If CheckForMouseObject(lXLow, lXHigh, lYHigh, lYLow) Then
+            If CheckForMouseObject(lXLow, lXHigh, lYLow, lYHigh) Then
                 picConstVis.Cursor = Cursors.Cross
             Else
                 picConstVis.Cursor = Cursors.Default

@@ -157,22 +157,22 @@ Partial Public Class frmConstellations
             Next
 
             'draw the ra lines
-            Dim lndecmins As Short = 30
+            Dim lnramins As Short = 30
             If g_span_0hrs Then
                 ' Ranges narrower than 3.5 h get 15-minute steps instead of 30. A wrapped width is
                 ' 24 - g_max_ra + g_min_ra, so 23 h to 1 h is 2 h wide.
                 If (24 - g_max_ra) + g_min_ra < 3.5 Then
-                    lndecmins = 15
+                    lnramins = 15
                 End If
                 ' VB's / operator divides as floating point, so 15 / 60 = 0.25, and a 2 h width
                 ' gives 8 steps.
-                lnMaxLines = Convert.ToInt32((24 - g_max_ra + g_min_ra) / (CDbl(lndecmins / 60)))
+                lnMaxLines = Convert.ToInt32((24 - g_max_ra + g_min_ra) / (CDbl(lnramins / 60)))
                 lnlblVal = Convert.ToSingle(g_min_ra)
             Else
                 If g_max_ra - g_min_ra < 3.5 Then
-                    lndecmins = 15
+                    lnramins = 15
                 End If
-                lnMaxLines = Convert.ToInt32((g_max_ra - g_min_ra) / (CDbl(lndecmins / 60)))
+                lnMaxLines = Convert.ToInt32((g_max_ra - g_min_ra) / (CDbl(lnramins / 60)))
                 lnlblVal = Convert.ToSingle(g_max_ra)
             End If
 
@@ -180,7 +180,7 @@ Partial Public Class frmConstellations
             ' The loop stops at lnMaxLines - 1 because steps 0 and lnMaxLines fall on the left and
             ' right borders.
             For lnum = 1 To lnMaxLines - 1
-                drg.VALRILINCurrentX = Convert.ToInt32(GRID_MARGIN + (lnum * ((lndecmins) * (g_pxls_ra_min))))
+                drg.VALRILINCurrentX = Convert.ToInt32(GRID_MARGIN + (lnum * ((lnramins) * (g_pxls_ra_min))))
                 If pDrawGrid Then
                     drg.VALRILINDrawLine(bmpChart, drg.VALRILINCurrentX, GRID_MARGIN, drg.VALRILINCurrentX, g_y_axis_size + GRID_MARGIN, dco.chartRADecLineColour, 1, Drawing2D.DashStyle.Dot)
                 Else
@@ -192,20 +192,20 @@ Partial Public Class frmConstellations
                 If g_span_0hrs Then
                     ' When the label passes below zero it wraps to 24. Starting at 1.0 with
                     ' 30-minute steps, the labels read 0.5, 0.0, then -0.5 becomes 23.5.
-                    lnlblVal = Convert.ToSingle(lnlblVal - (lndecmins / 60))
+                    lnlblVal = Convert.ToSingle(lnlblVal - (lnramins / 60))
                     If lnlblVal < 0 Then
                         lnlblVal = (24 - System.Math.Abs(lnlblVal))
                     End If
                 Else
-                    lnlblVal = Convert.ToSingle(lnlblVal - (lndecmins / 60))
+                    lnlblVal = Convert.ToSingle(lnlblVal - (lnramins / 60))
                 End If
                 lnCalcs.decimalToHMS(lnlblVal, lnhr, lnmin, lndsec)
                 drg.VALRILINCurrentY = TEXT_OFF + 18
                 ' Each label is shifted TEXT_OFF to the left so it starts before its line.
-                drg.VALRILINCurrentX = Convert.ToInt32(GRID_MARGIN + (lnum * ((lndecmins) * (g_pxls_ra_min))) - TEXT_OFF)
+                drg.VALRILINCurrentX = Convert.ToInt32(GRID_MARGIN + (lnum * ((lnramins) * (g_pxls_ra_min))) - TEXT_OFF)
                 drg.VALRILINPrintText(bmpChart, lnhr.ToString("00") & ":" & lnmin.ToString("00"), drg.VALRILINCurrentX, drg.VALRILINCurrentY, dco.chartRADecLineColour, My.Settings.ChartAxisLabelsFont)
 
-                drg.VALRILINCurrentX = Convert.ToInt32(GRID_MARGIN + (lnum * ((lndecmins) * (g_pxls_ra_min))) - TEXT_OFF)
+                drg.VALRILINCurrentX = Convert.ToInt32(GRID_MARGIN + (lnum * ((lnramins) * (g_pxls_ra_min))) - TEXT_OFF)
                 drg.VALRILINCurrentY = g_y_axis_size + GRID_MARGIN + TEXT_OFF
                 drg.VALRILINPrintText(bmpChart, lnhr.ToString("00") & ":" & lnmin.ToString("00"), drg.VALRILINCurrentX, drg.VALRILINCurrentY, dco.chartRADecLineColour, My.Settings.ChartAxisLabelsFont)
             Next
@@ -331,7 +331,7 @@ Partial Public Class frmConstellations
         Dim decSign As String
         Dim calcs As New calculations
         Dim objStarLabel As String = ""
-        Dim drawinglx200star As Boolean
+        Dim inRange As Boolean
         Dim decstatus As String = ""
         Dim decMaxPos, decMinPos As Byte
         Dim raMaxPos, raMinPos As Byte
@@ -401,7 +401,7 @@ Partial Public Class frmConstellations
             'loop through each star and draw those within the bounds
             For Each star In lstBrightestStars
 
-                drawinglx200star = False
+                inRange = False
                 starMagnitude = Convert.ToDouble(star.Item("vis_mag"))
                 ' objStarname is refreshed only while names are shown. It falls back to bayer_name
                 ' when common_name is empty.
@@ -428,11 +428,11 @@ Partial Public Class frmConstellations
                     If g_span_0hrs Then
                         If (star_Ra >= raMaxPos And star_Ra <= 24 Or star_Ra >= 0 And star_Ra <= raMinPos) And _
                         (decSign = "+" And System.Math.Abs(star_Dec) >= decMinPos And System.Math.Abs(star_Dec) <= (decMaxPos) Or decSign = "-" And System.Math.Abs(star_Dec) >= decMaxPos And System.Math.Abs(star_Dec) <= decMinPos) Then
-                            drawinglx200star = True
+                            inRange = True
                         End If
                     Else
                         If star_Ra >= raMinPos And star_Ra <= raMaxPos And (decSign = "+" And System.Math.Abs(star_Dec) >= decMinPos And System.Math.Abs(star_Dec) <= (decMaxPos) Or decSign = "-" And System.Math.Abs(star_Dec) >= decMaxPos And System.Math.Abs(star_Dec) <= decMinPos) Then
-                            drawinglx200star = True
+                            inRange = True
                         End If
                     End If
                 Else
@@ -441,18 +441,18 @@ Partial Public Class frmConstellations
                     If g_span_0hrs Then
                         If (star_Ra >= raMaxPos And star_Ra <= 24 Or star_Ra >= 0 And star_Ra <= raMinPos) And _
                         (decSign = "+" And star_Dec >= 0 And star_Dec <= decMaxPos Or decSign = "-" And System.Math.Abs(star_Dec) >= 0 And System.Math.Abs(star_Dec) <= (decMinPos)) Then
-                            drawinglx200star = True
+                            inRange = True
                         End If
                     Else
                         If star_Ra >= raMinPos And star_Ra <= raMaxPos And (decSign = "+" And System.Math.Abs(star_Dec) >= 0 And System.Math.Abs(star_Dec) <= decMaxPos Or decSign = "-" And System.Math.Abs(star_Dec) >= 0 And System.Math.Abs(star_Dec) <= decMinPos) Then
-                            drawinglx200star = True
+                            inRange = True
                         End If
 
                     End If
 
                 End If
 
-                If drawinglx200star = True Then
+                If inRange = True Then
                     'draw the stars
                     objStarLabel = "BS"
                     ' The magnitude passed for drawing is rounded to a whole number by
@@ -486,7 +486,7 @@ Partial Public Class frmConstellations
         Dim decSign As String
         Dim calcs As New calculations
         Dim objStarLabel As String = ""
-        Dim drawinglx200star As Boolean
+        Dim inRange As Boolean
         Dim decstatus As String = ""
         Dim decMaxPos, decMinPos As Byte
         Dim raMaxPos, raMinPos As Byte
@@ -544,7 +544,7 @@ Partial Public Class frmConstellations
             'loop through each star and draw those within the bounds
             For Each star In lstTychoStars
 
-                drawinglx200star = False
+                inRange = False
                 starMagnitude = Convert.ToDouble(star.Item("VT"))
                 ' The test is strict, so a star of exactly pMagMax is skipped. DrawLX200AlignStars
                 ' uses <= instead.
@@ -563,29 +563,29 @@ Partial Public Class frmConstellations
                         If g_span_0hrs Then
                             If (star_Ra >= raMaxPos And star_Ra <= 24 Or star_Ra >= 0 And star_Ra <= raMinPos) And _
                             (decSign = "+" And System.Math.Abs(star_Dec) >= decMinPos And System.Math.Abs(star_Dec) <= (decMaxPos) Or decSign = "-" And System.Math.Abs(star_Dec) >= decMaxPos And System.Math.Abs(star_Dec) <= decMinPos) Then
-                                drawinglx200star = True
+                                inRange = True
                             End If
                         Else
                             If star_Ra >= raMinPos And star_Ra <= raMaxPos And (decSign = "+" And System.Math.Abs(star_Dec) >= decMinPos And System.Math.Abs(star_Dec) <= (decMaxPos) Or decSign = "-" And System.Math.Abs(star_Dec) >= decMaxPos And System.Math.Abs(star_Dec) <= decMinPos) Then
-                                drawinglx200star = True
+                                inRange = True
                             End If
                         End If
                     Else
                         If g_span_0hrs Then
                             If (star_Ra >= raMaxPos And star_Ra <= 24 Or star_Ra >= 0 And star_Ra <= raMinPos) And _
                             (decSign = "+" And star_Dec >= 0 And star_Dec <= decMaxPos Or decSign = "-" And System.Math.Abs(star_Dec) >= 0 And System.Math.Abs(star_Dec) <= (decMinPos)) Then
-                                drawinglx200star = True
+                                inRange = True
                             End If
                         Else
                             If star_Ra >= raMinPos And star_Ra <= raMaxPos And (decSign = "+" And System.Math.Abs(star_Dec) >= 0 And System.Math.Abs(star_Dec) <= decMaxPos Or decSign = "-" And System.Math.Abs(star_Dec) >= 0 And System.Math.Abs(star_Dec) <= decMinPos) Then
-                                drawinglx200star = True
+                                inRange = True
                             End If
 
                         End If
 
                     End If
 
-                    If drawinglx200star = True Then
+                    If inRange = True Then
                         'draw the stars
                         DrawConstellationObject("BS", star_Ra, star_Dec, objChartStruct.Xpos, objChartStruct.YPos, Convert.ToInt32(starMagnitude), 0, "")
                         objDesc.SetDescription(objectDescription.objectDescType.TychoStar, star_Ra, star_Dec, star)

@@ -50,7 +50,7 @@ Partial Public Class frmConstellations
             'Get all constellation shapes
             GetAllConstellationShapes()
 
-            ' Get all QND Objects
+            ' Get all deep-sky objects
             GetAllNGC()
             getAllMessier()
             GetAllCaldwell()

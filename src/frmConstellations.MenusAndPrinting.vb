@@ -27,17 +27,17 @@ Partial Public Class frmConstellations
     ''' </summary>
     Private Sub DVGConst_RowEnter1(ByVal sender As System.Object, ByVal e As System.Windows.Forms.DataGridViewCellEventArgs) Handles DVGConst.RowEnter
         Dim myConstID As String = ""
-        Dim myConstAR As Single
-        Dim myContstName As String = ""
+        Dim myConstRA As Single
+        Dim myConstName As String = ""
         Dim myConstDec As Single
         Dim mySpaninRA0HrYN As String = ""
         Try
 
             myConstID = DVGConst.Rows(e.RowIndex).Cells(0).Value.ToString
-            myContstName = DVGConst.Rows(e.RowIndex).Cells(1).Value.ToString
+            myConstName = DVGConst.Rows(e.RowIndex).Cells(1).Value.ToString
             mySpaninRA0HrYN = DVGConst.Rows(e.RowIndex).Cells(2).Value.ToString
             myConstDec = Convert.ToSingle(DVGConst.Rows(e.RowIndex).Cells(3).Value.ToString)
-            myConstAR = Convert.ToSingle(DVGConst.Rows(e.RowIndex).Cells(4).Value.ToString)
+            myConstRA = Convert.ToSingle(DVGConst.Rows(e.RowIndex).Cells(4).Value.ToString)
             ' An empty span flag is treated as "N".
             If mySpaninRA0HrYN = "" Then
                 mySpaninRA0HrYN = "N"
@@ -45,7 +45,7 @@ Partial Public Class frmConstellations
             ' The chart is redrawn only when the entered row is a different constellation, so
             ' re-entering the same row does nothing.
             If myConstID <> "" And (gCurrConstCode <> myConstID) Then
-                drawConstellation(myConstID, myContstName, mySpaninRA0HrYN, False)
+                drawConstellation(myConstID, myConstName, mySpaninRA0HrYN, False)
             End If
         Catch ex As Exception
             MsgBox(ex.Message & vbNewLine & "In Sub: " & System.Reflection.MethodInfo.GetCurrentMethod.Name)

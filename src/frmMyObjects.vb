@@ -48,25 +48,25 @@ Public Class frmMyObjects
     ''' </summary>
     Private Sub Best_objectsDataGridView_CellValidating(ByVal sender As Object, ByVal e As System.Windows.Forms.DataGridViewCellValidatingEventArgs) Handles Best_objectsDataGridView.CellValidating
         Try
-            Dim iErrorText As String = ""
+            Dim iFormattedValue As String = ""
             ' Cleared first so that a corrected value removes an earlier error icon.
             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = Nothing
             ' FormattedValue is the text being committed, not the stored Value yet. For the two
             ' combo columns it is the chosen item.
-            iErrorText = e.FormattedValue.ToString()
+            iFormattedValue = e.FormattedValue.ToString()
 
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_ID" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "ID must be entered and unique"
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_type" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Type must be entered"
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_const_code" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Constellation code must be entered"
                 End If
             End If
@@ -75,7 +75,7 @@ Public Class frmMyObjects
                 Try
                     ' Parsed only to test the text. Single.Parse follows the current culture, so
                     ' which decimal separator is accepted depends on the machine's settings.
-                    Dim s = Single.Parse(iErrorText)
+                    Dim s = Single.Parse(iFormattedValue)
                 Catch ex As FormatException
 
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Invalid format - magnitude must be an number"
@@ -84,29 +84,29 @@ Public Class frmMyObjects
                 ' Runs after the parse so that, for an empty cell, the FormatException message
                 ' from Single.Parse is overwritten. For example, "" gives "Magnitude must be
                 ' entered", "abc" gives the format message, and "4.5" leaves no error.
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
 
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Magnitude must be entered"
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_size" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Size must be entered"
                 End If
             End If
 
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_ra_hrs" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "RA Hrs must be entered"
                 Else
                     Try
                         ' Parse throws FormatException for text such as "1a" or "1.5". An
                         ' OverflowException is not a FormatException, so it falls to the outer
                         ' Catch instead. A leading sign and surrounding spaces are accepted.
-                        Dim s = Integer.Parse(iErrorText)
+                        Dim s = Integer.Parse(iFormattedValue)
 
                         ' Bounds are inclusive: 0 and 23 pass, 24 fails.
-                        If Convert.ToInt32(iErrorText) < 0 Or Convert.ToInt32(iErrorText) > 23 Then
+                        If Convert.ToInt32(iFormattedValue) < 0 Or Convert.ToInt32(iFormattedValue) > 23 Then
                             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "RA Hrs must be between 0 and 23"
                         End If
                     Catch ex As FormatException
@@ -119,13 +119,13 @@ Public Class frmMyObjects
 
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_ra_mins" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "RA Mins must be entered"
                 Else
                     Try
-                        Dim s = Integer.Parse(iErrorText)
+                        Dim s = Integer.Parse(iFormattedValue)
 
-                        If Convert.ToInt32(iErrorText) < 0 Or Convert.ToInt32(iErrorText) > 59 Then
+                        If Convert.ToInt32(iFormattedValue) < 0 Or Convert.ToInt32(iFormattedValue) > 59 Then
                             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "RA Mins must be between 0 and 59"
                         End If
                     Catch ex As FormatException
@@ -136,13 +136,13 @@ Public Class frmMyObjects
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_ra_secs" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "RA Secs must be entered"
                 Else
                     Try
-                        Dim s = Integer.Parse(iErrorText)
+                        Dim s = Integer.Parse(iFormattedValue)
 
-                        If Convert.ToInt32(iErrorText) < 0 Or Convert.ToInt32(iErrorText) > 59 Then
+                        If Convert.ToInt32(iFormattedValue) < 0 Or Convert.ToInt32(iFormattedValue) > 59 Then
                             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "RA Secs must be between 0 and 59"
                         End If
                     Catch ex As FormatException
@@ -153,16 +153,16 @@ Public Class frmMyObjects
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_dec_degs" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Dec Degrees must be entered"
                 Else
 
                     Try
-                        Dim s = Integer.Parse(iErrorText)
+                        Dim s = Integer.Parse(iFormattedValue)
 
                         ' The range is signed and inclusive: "-90", "+45" and "90" pass, while
                         ' "-91" fails. The column allows 3 characters so that the sign fits.
-                        If Convert.ToInt32(iErrorText) < -90 Or Convert.ToInt32(iErrorText) > 90 Then
+                        If Convert.ToInt32(iFormattedValue) < -90 Or Convert.ToInt32(iFormattedValue) > 90 Then
                             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Dec Degrees must be between -90 and +90"
                         End If
                     Catch ex As FormatException
@@ -174,13 +174,13 @@ Public Class frmMyObjects
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_dec_mins" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Dec Mins must be entered"
                 Else
                     Try
-                        Dim s = Integer.Parse(iErrorText)
+                        Dim s = Integer.Parse(iFormattedValue)
 
-                        If Convert.ToInt32(iErrorText) < 0 Or Convert.ToInt32(iErrorText) > 59 Then
+                        If Convert.ToInt32(iFormattedValue) < 0 Or Convert.ToInt32(iFormattedValue) > 59 Then
                             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Dec mins must be between 0 and 59"
                         End If
                     Catch ex As FormatException
@@ -191,13 +191,13 @@ Public Class frmMyObjects
                 End If
             End If
             If Me.Best_objectsDataGridView.Columns(e.ColumnIndex).Name = "col_dec_secs" Then
-                If iErrorText.Length = 0 Then
+                If iFormattedValue.Length = 0 Then
                     Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Dec Secs must be entered"
                 Else
                     Try
-                        Dim s = Integer.Parse(iErrorText)
+                        Dim s = Integer.Parse(iFormattedValue)
 
-                        If Convert.ToInt32(iErrorText) < 0 Or Convert.ToInt32(iErrorText) > 59 Then
+                        If Convert.ToInt32(iFormattedValue) < 0 Or Convert.ToInt32(iFormattedValue) > 59 Then
                             Best_objectsDataGridView.Rows(e.RowIndex).Cells(e.ColumnIndex).ErrorText = "Dec secs must be between 0 and 59"
                         End If
                     Catch ex As FormatException

@@ -88,8 +88,8 @@ Public Class frmObjectList
         ' With no catalogue checked or nothing in the constellation, this stays empty and the grid
         ' shows no rows.
         Dim aList As List(Of constObjectList) = New List(Of constObjectList)
+        Dim ra As String = ""
         Dim dec As String = ""
-        Dim decstr As String = ""
         Try
 
             Dim cCalc As New calculations
@@ -146,15 +146,15 @@ Public Class frmObjectList
             If showHerschel400.Checked Then
                 For Each row As SelteVanDataSet.herschel400Row In frmConstellations.lstHerschel
                     If row("const_code").ToString = pConstCode Then
-                        ' Herschel rows keep position as text cut at fixed offsets. In "dec",
-                        ' characters 0-1 are RA hours and 3-4 are minutes. In "decstr", characters
+                        ' Herschel rows keep position as text cut at fixed offsets. In "ra",
+                        ' characters 0-1 are RA hours and 3-4 are minutes. In "dec", characters
                         ' 0-2 are signed degrees and 4-5 are minutes. For example, "05 34.5" gives
                         ' 5 and 34, and "+22 01" gives 22 and 1. The minutes take the sign too, so
                         ' "-00 28" stays south. Shorter text throws and ends the whole build.
-                        dec = row("RA").ToString
-                        decstr = row("DEC").ToString
+                        ra = row("RA").ToString
+                        dec = row("DEC").ToString
                         Dim objs As New constObjectList("Herschel", row("herschelnbr").ToString, row("type").ToString, row("mag").ToString, _
-                                                        Convert.ToInt32(dec.Substring(0, 2)), Convert.ToInt32(dec.Substring(3, 2)), Convert.ToInt32(decstr.Substring(0, 3)), Convert.ToInt32(decstr.Substring(0, 1) & decstr.Substring(4, 2)), row("notes").ToString)
+                                                        Convert.ToInt32(ra.Substring(0, 2)), Convert.ToInt32(ra.Substring(3, 2)), Convert.ToInt32(dec.Substring(0, 3)), Convert.ToInt32(dec.Substring(0, 1) & dec.Substring(4, 2)), row("notes").ToString)
                         aList.Add(objs)
                     End If
                 Next
