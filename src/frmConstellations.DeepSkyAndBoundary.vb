@@ -6,8 +6,7 @@ Partial Public Class frmConstellations
     Inherits System.Windows.Forms.Form
 
     ''' <summary>
-    ''' Width and height minus 100, and the literal +50 in the x formulas, both assume this 50-pixel
-    ''' margin on each side.
+    ''' Width and height minus 100 assume this 50-pixel margin on each side.
     ''' </summary>
     Private Const GRID_MARGIN As Integer = 50
     Private Const TEXT_OFF As Integer = 12  'when drawing the text for an object the x co-ord has to be be offset to place the text neatly with the object. Depends onthe font size!!
@@ -273,7 +272,7 @@ Partial Public Class frmConstellations
                                                      decMin, _
                                                      decSex, _
                                                      chartObjPos.Xpos, _
-                                                     chartObjPos.YPos, -99)
+                                                     chartObjPos.YPos, drawConstObject.NO_MAG)
                         'print the object text
                         drg.VALRILINCurrentX = chartObjPos.Xpos + TEXT_OFF
                         drg.VALRILINCurrentY = chartObjPos.YPos
@@ -314,7 +313,7 @@ Partial Public Class frmConstellations
     ''' <param name="p_y_pos">Return of y coordinate on chart</param>
     ''' <remarks></remarks>
     Private Sub DrawConstellationObject(ByVal p_typ As String, ByVal p_ra As Double, ByVal p_dec As Double, _
-                                        ByRef p_x_pos As Integer, ByRef p_y_pos As Integer, Optional ByVal p_mag As Integer = -99, _
+                                        ByRef p_x_pos As Integer, ByRef p_y_pos As Integer, Optional ByVal p_mag As Integer = drawConstObject.NO_MAG, _
                                         Optional ByRef p_highlight As Short = 0, Optional p_spectral_type As String = "")
         'p_highlight = draw with a highlighted box around
         Dim xra As Double = 0       'used if the chart spans across 0 hrs.
@@ -339,12 +338,12 @@ Partial Public Class frmConstellations
                     xra = p_ra
                 End If
                 'the extra 50 pixels are added to the calculation to off set the x to its correct position
-                xx = (g_x_axis_size - (xra - g_max_ra) * 60 * g_pxls_ra_min) + 50
+                xx = (g_x_axis_size - (xra - g_max_ra) * 60 * g_pxls_ra_min) + GRID_MARGIN
             Else 'the extra 50 pixels are added to the calculation to off set the x to its correct position
                 ' Worked example with a 700-pixel x-axis from 5h to 6h (11.667 px per minute): RA
                 ' 5.5h gives 700 - 350 + 50 = 400. g_min_ra lands at 750 and g_max_ra at 50. The
                 ' Double result is rounded to the nearest whole pixel when stored in the Integer.
-                xx = (g_x_axis_size - (p_ra - g_min_ra) * 60 * g_pxls_ra_min) + 50
+                xx = (g_x_axis_size - (p_ra - g_min_ra) * 60 * g_pxls_ra_min) + GRID_MARGIN
             End If
             'incorporate the margin offset in the y-calculation
             yy = (g_y_axis_size + GRID_MARGIN) - ((p_dec - g_min_dec) * 60 * g_pxls_dec_min)
@@ -411,9 +410,9 @@ Partial Public Class frmConstellations
                 Else
                     xra = g_ra(1)
                 End If
-                x1 = (g_x_axis_size - (xra - g_max_ra) * 60 * g_pxls_ra_min) + 50
+                x1 = (g_x_axis_size - (xra - g_max_ra) * 60 * g_pxls_ra_min) + GRID_MARGIN
             Else
-                x1 = (g_x_axis_size - (g_ra(1) - g_min_ra) * 60 * g_pxls_ra_min) + 50
+                x1 = (g_x_axis_size - (g_ra(1) - g_min_ra) * 60 * g_pxls_ra_min) + GRID_MARGIN
             End If
             'incorporate the margin offset in the y-calculation
             y1 = (g_y_axis_size + GRID_MARGIN) - ((g_dec(1) - g_min_dec) * 60 * g_pxls_dec_min)
@@ -428,9 +427,9 @@ Partial Public Class frmConstellations
                         xra = g_ra(aa)
                     End If
                     'the extra 50 pixels are added to the calculation to off set the x to its correct position
-                    x2 = (g_x_axis_size - (xra - g_max_ra) * 60 * g_pxls_ra_min) + 50
+                    x2 = (g_x_axis_size - (xra - g_max_ra) * 60 * g_pxls_ra_min) + GRID_MARGIN
                 Else 'the extra 50 pixels are added to the calculation to off set the x to its correct position
-                    x2 = (g_x_axis_size - (g_ra(aa) - g_min_ra) * 60 * g_pxls_ra_min) + 50
+                    x2 = (g_x_axis_size - (g_ra(aa) - g_min_ra) * 60 * g_pxls_ra_min) + GRID_MARGIN
                 End If
 
                 'incorporate the margin offset in the y-calculation

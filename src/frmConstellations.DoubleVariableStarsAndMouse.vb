@@ -444,11 +444,11 @@ Partial Public Class frmConstellations
                 gr2.Dispose()
             End If
 
-            lXLow = CInt(e.X) - 6
-            lXHigh = CInt(e.X) + 6
+            lXLow = CInt(e.X) - MOUSE_PROXIMITY
+            lXHigh = CInt(e.X) + MOUSE_PROXIMITY
             ' Any object within 6 pixels each way counts as a hit.
-            lYLow = CInt(e.Y) - 6
-            lYHigh = CInt(e.Y) + 6
+            lYLow = CInt(e.Y) - MOUSE_PROXIMITY
+            lYHigh = CInt(e.Y) + MOUSE_PROXIMITY
 
             If CheckForMouseObject(lXLow, lXHigh, lYLow, lYHigh) Then
                 picConstVis.Cursor = Cursors.Cross

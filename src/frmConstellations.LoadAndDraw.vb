@@ -712,7 +712,7 @@ Partial Public Class frmConstellations
                     hnbr = rowDSOverlay.Item("herschelnbr").ToString
                     objStr = "HERSCHEL" + rowDSOverlay.Item("type").ToString
 
-                    DrawConstellationObject(objStr, hra, hdecl, ChartObjPos.Xpos, ChartObjPos.YPos, -99, 0, "")
+                    DrawConstellationObject(objStr, hra, hdecl, ChartObjPos.Xpos, ChartObjPos.YPos, drawConstObject.NO_MAG, 0, "")
                     objIDStr = hnbr
                     ' The number label sits TEXT_OFF pixels right of ChartObjPos.Xpos as it stands
                     ' after DrawConstellationObject.
