@@ -149,8 +149,8 @@ Partial Public Class frmConstellations
                 ' BestDoubleStarsCt counts only the stars that passed.
                 If InRange Then
                     BestDoubleStarsCt = BestDoubleStarsCt + 1
-                    DrawConstellationObject("DS", CDbl(raDec), CDbl(decDec), objChartStruct.Xpos, objChartStruct.YPos, CType(magnitude, Integer), 0, "")
-                    objDescription.SetDescription(objectDescription.objectDescType.DoubleStar, CType(raDec, Double), CType(decDec, Double), objDoubleStar)
+                    DrawConstellationObject("DS", raDec, decDec, objChartStruct.Xpos, objChartStruct.YPos, CType(magnitude, Integer), 0, "")
+                    objDescription.SetDescription(objectDescription.objectDescType.DoubleStar, raDec, decDec, objDoubleStar)
                     objChartStruct.description = objDescription.description
                     objChartStruct.descriptionWithBreakOnNotes = objDescription.descriptionWithNotesBreak
                     objChartStruct.ObjType = objectDescription.objectDescType.DoubleStar
@@ -285,8 +285,8 @@ Partial Public Class frmConstellations
                     End If
                     If InRange Then
                         GCVSCt = GCVSCt + 1
-                        DrawConstellationObject("VS", CDbl(raDec), CDbl(decDec), objChartStruct.Xpos, objChartStruct.YPos, CType(magnitude, Integer), 0, "")
-                        objDescription.SetDescription(objectDescription.objectDescType.VarStar, CType(raDec, Double), CType(decDec, Double), objVarStar)
+                        DrawConstellationObject("VS", raDec, decDec, objChartStruct.Xpos, objChartStruct.YPos, CType(magnitude, Integer), 0, "")
+                        objDescription.SetDescription(objectDescription.objectDescType.VarStar, raDec, decDec, objVarStar)
                         objChartStruct.description = objDescription.description
                         objChartStruct.descriptionWithBreakOnNotes = objDescription.descriptionWithNotesBreak
                         objChartStruct.ObjType = objectDescription.objectDescType.VarStar
@@ -444,11 +444,11 @@ Partial Public Class frmConstellations
                 gr2.Dispose()
             End If
 
-            lXLow = CInt(e.X) - MOUSE_PROXIMITY
-            lXHigh = CInt(e.X) + MOUSE_PROXIMITY
+            lXLow = e.X - MOUSE_PROXIMITY
+            lXHigh = e.X + MOUSE_PROXIMITY
             ' Any object within 6 pixels each way counts as a hit.
-            lYLow = CInt(e.Y) - MOUSE_PROXIMITY
-            lYHigh = CInt(e.Y) + MOUSE_PROXIMITY
+            lYLow = e.Y - MOUSE_PROXIMITY
+            lYHigh = e.Y + MOUSE_PROXIMITY
 
             If CheckForMouseObject(lXLow, lXHigh, lYLow, lYHigh) Then
                 picConstVis.Cursor = Cursors.Cross

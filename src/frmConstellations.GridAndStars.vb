@@ -166,13 +166,13 @@ Partial Public Class frmConstellations
                 End If
                 ' VB's / operator divides as floating point, so 15 / 60 = 0.25, and a 2 h width
                 ' gives 8 steps.
-                lnMaxLines = Convert.ToInt32((24 - g_max_ra + g_min_ra) / (CDbl(lnramins / 60)))
+                lnMaxLines = Convert.ToInt32((24 - g_max_ra + g_min_ra) / (lnramins / 60))
                 lnlblVal = Convert.ToSingle(g_min_ra)
             Else
                 If g_max_ra - g_min_ra < 3.5 Then
                     lnramins = 15
                 End If
-                lnMaxLines = Convert.ToInt32((g_max_ra - g_min_ra) / (CDbl(lnramins / 60)))
+                lnMaxLines = Convert.ToInt32((g_max_ra - g_min_ra) / (lnramins / 60))
                 lnlblVal = Convert.ToSingle(g_max_ra)
             End If
 

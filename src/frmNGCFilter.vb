@@ -139,7 +139,7 @@ Public Class frmNGCFilter
             txtEstimateTotal.Text = k.ToString
             ' The / operator divides as Double and Int truncates, so 1234 matches out of 7840 give
             ' 15.7, shown as 15.
-            txtEstimatePcnt.Text = Convert.ToString(Int(CInt(k) / CInt(x) * 100))
+            txtEstimatePcnt.Text = Convert.ToString(Int(k / x * 100))
 
         Catch ex As Exception
             MsgBox(ex.Message & vbCrLf & "In Sub: " & System.Reflection.MethodInfo.GetCurrentMethod.Name)
