@@ -35,9 +35,9 @@ Partial Public Class frmConstellations
             'assume the user does not ant to see any bdouble stars
             BestDoubleStarsCt = 0
 
-            ' decstatus is "-" when the whole range is at or south of 0, "+" when at or north of 0, and
-            ' "+/-" when it straddles the equator. It picks which set of declination tests is
-            ' used.
+            ' decstatus is "-" when the whole range is at or south of 0, "+" when at or north of
+            ' 0, and "+/-" when it straddles the equator. It picks which set of declination tests
+            ' is used.
             If pDecMin <= 0 And pDecMax <= 0 Then
                 decstatus = "-"
             ElseIf pDecMin >= 0 And pDecMax >= 0 Then
@@ -433,15 +433,15 @@ Partial Public Class frmConstellations
             currDec.Text = "Dec: " & If(decDec < 0, "-", "") & Math.Abs(deg).ToString("#00") & ":" & mins.ToString("00")
 
             If e.Button = Windows.Forms.MouseButtons.Left Then
-                ' The clean chart is copied into bmp2 on every move, which erases the previous
-                ' rubber band. bmpChart itself never carries the rectangle.
-                Dim gr2 As Graphics = Graphics.FromImage(bmp2)
-                gr2.DrawImage(bmpChart, 0, 0)
+                ' The clean chart is copied into bmpZoomBox on every move, which erases the
+                ' previous rubber band. bmpChart itself never carries the rectangle.
+                Dim grZoomBox As Graphics = Graphics.FromImage(bmpZoomBox)
+                grZoomBox.DrawImage(bmpChart, 0, 0)
                 g_zoom_x_end = e.X
                 g_zoom_y_end = e.Y
-                drg.VALRILINEmptyRectangle(bmp2, g_zoom_x_start, g_zoom_y_start, e.X - g_zoom_x_start, e.Y - g_zoom_y_start, Color.White, 1)
-                picConstVis.Image = bmp2
-                gr2.Dispose()
+                drg.VALRILINEmptyRectangle(bmpZoomBox, g_zoom_x_start, g_zoom_y_start, e.X - g_zoom_x_start, e.Y - g_zoom_y_start, Color.White, 1)
+                picConstVis.Image = bmpZoomBox
+                grZoomBox.Dispose()
             End If
 
             lXLow = e.X - MOUSE_PROXIMITY

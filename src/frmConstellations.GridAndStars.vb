@@ -228,8 +228,8 @@ Partial Public Class frmConstellations
             bmpChart = New Bitmap(picConstVis.Width, picConstVis.Height)
 
             'clear picture drawing area
-            If bmp2 IsNot Nothing Then bmp2.Dispose()
-            bmp2 = New Bitmap(bmpChart.Width, bmpChart.Height)
+            If bmpZoomBox IsNot Nothing Then bmpZoomBox.Dispose()
+            bmpZoomBox = New Bitmap(bmpChart.Width, bmpChart.Height)
 
             ' There is nothing to redraw until a constellation code has been stored.
             If gCurrConstCode <> "" Then

@@ -27,9 +27,9 @@ Partial Public Class frmConstellations
 
 
             ' The chart bitmap is sized from the picture box after any maximise above, so it
-            ' matches the maximised size. bmp2 always has the same size as bmpChart.
+            ' matches the maximised size. bmpZoomBox always has the same size as bmpChart.
             bmpChart = New Bitmap(picConstVis.Width, picConstVis.Height)
-            bmp2 = New Bitmap(bmpChart.Width, bmpChart.Height)
+            bmpZoomBox = New Bitmap(bmpChart.Width, bmpChart.Height)
             ' Zero zoom corners mean no zoom box has been chosen yet.
             g_zoom_x_start = 0
             g_zoom_y_start = 0

@@ -21,7 +21,7 @@ Partial Public Class frmConstellations
 
     Public bmpChart As Bitmap                    ' Fundamental chart to be drawn
     Public bmpChartGraphics As Graphics          ' Graphics to be plotted
-    Dim bmp2 As Drawing.Bitmap                   ' Valrilin processing bitmap
+    Dim bmpZoomBox As Drawing.Bitmap             ' copy of the chart with the zoom box drawn on it
     Dim drg As New drawGraphics                  ' dll graphics for plotting background chart
     Dim dco As New drawConstObject               ' dll constellation routines
     Dim img As New VALRILINImage.VALRILINImage
