@@ -184,7 +184,7 @@ Public Class frmObjectList
                     If row("const_code").ToString = pConstCode Then
                         ' Both component magnitudes share the Mag column, for example "3.1,5.2".
                         Dim objs As New constObjectList("Best Doubles", row("object").ToString, "DBL", row("mag1").ToString & "," & row("mag2").ToString, _
-                                                        Convert.ToInt32(row("ra_hrs").ToString), Convert.ToInt32(row("ra_mins").ToString), Convert.ToInt32(row("dec_degs").ToString), Convert.ToInt32(row("dec_mins").ToString), row("notes").ToString & "Separation:" & row("separation").ToString)
+                                                        Convert.ToInt32(row("ra_hrs").ToString), Convert.ToInt32(row("ra_mins").ToString), Convert.ToInt32(row("dec_sign").ToString & row("dec_degs").ToString), Convert.ToInt32(row("dec_sign").ToString & row("dec_mins").ToString), row("notes").ToString & "Separation:" & row("separation").ToString)
                         aList.Add(objs)
                     End If
                 Next

@@ -76,6 +76,9 @@ Public Class FindAndListTests
         ' Mintaka lies 18' south of the equator.
         Dim mintaka = list.dgrdConstObjects.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("nbr").Value.ToString = "Mintaka")
         Assert.Equal("-00:18", mintaka.Cells("decStr").Value)
+        ' Bet Ori, a double, lies south too.
+        Dim betOri = list.dgrdConstObjects.Rows.Cast(Of DataGridViewRow).First(Function(r) r.Cells("nbr").Value.ToString = "Bet Ori")
+        Assert.Equal("-08:12", betOri.Cells("decStr").Value)
         list.showMessier.PerformClick()
         Application.DoEvents()
         Assert.DoesNotContain("Messier", sources())
